@@ -1,0 +1,264 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmrptledgerstatements
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmrptledgerstatements))
+        Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.cboaccounts = New System.Windows.Forms.ComboBox()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.txtenddate = New System.Windows.Forms.DateTimePicker()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.txtstartdate = New System.Windows.Forms.DateTimePicker()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.btnpreview = New System.Windows.Forms.Button()
+        Me.btncancel = New System.Windows.Forms.Button()
+        Me.imglstcrud = New System.Windows.Forms.ImageList(Me.components)
+        Me.imglstcontrolbox = New System.Windows.Forms.ImageList(Me.components)
+        Me.imglststatus = New System.Windows.Forms.ImageList(Me.components)
+        Me.lblformtitlebar = New System.Windows.Forms.Label()
+        Me.pnltitlebar = New System.Windows.Forms.Panel()
+        Me.btnclose = New System.Windows.Forms.Button()
+        Me.Panel2.SuspendLayout()
+        Me.pnltitlebar.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Panel2
+        '
+        Me.Panel2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel2.Controls.Add(Me.cboaccounts)
+        Me.Panel2.Controls.Add(Me.Label8)
+        Me.Panel2.Controls.Add(Me.txtenddate)
+        Me.Panel2.Controls.Add(Me.Label2)
+        Me.Panel2.Controls.Add(Me.txtstartdate)
+        Me.Panel2.Controls.Add(Me.Label1)
+        Me.Panel2.Controls.Add(Me.btnpreview)
+        Me.Panel2.Controls.Add(Me.btncancel)
+        Me.Panel2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Panel2.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Panel2.Location = New System.Drawing.Point(0, 33)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(311, 116)
+        Me.Panel2.TabIndex = 15
+        '
+        'cboaccounts
+        '
+        Me.cboaccounts.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboaccounts.DropDownWidth = 400
+        Me.cboaccounts.Font = New System.Drawing.Font("Lucida Console", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cboaccounts.FormattingEnabled = True
+        Me.cboaccounts.IntegralHeight = False
+        Me.cboaccounts.Location = New System.Drawing.Point(79, 12)
+        Me.cboaccounts.MaxDropDownItems = 15
+        Me.cboaccounts.Name = "cboaccounts"
+        Me.cboaccounts.Size = New System.Drawing.Size(225, 20)
+        Me.cboaccounts.TabIndex = 0
+        '
+        'Label8
+        '
+        Me.Label8.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label8.ForeColor = System.Drawing.Color.DimGray
+        Me.Label8.Location = New System.Drawing.Point(14, 12)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(93, 23)
+        Me.Label8.TabIndex = 143
+        Me.Label8.Text = "Account"
+        Me.Label8.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'txtenddate
+        '
+        Me.txtenddate.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtenddate.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.txtenddate.Location = New System.Drawing.Point(197, 42)
+        Me.txtenddate.MinDate = New Date(2001, 1, 1, 0, 0, 0, 0)
+        Me.txtenddate.Name = "txtenddate"
+        Me.txtenddate.Size = New System.Drawing.Size(106, 23)
+        Me.txtenddate.TabIndex = 2
+        '
+        'Label2
+        '
+        Me.Label2.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.ForeColor = System.Drawing.Color.DimGray
+        Me.Label2.Location = New System.Drawing.Point(172, 42)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(32, 23)
+        Me.Label2.TabIndex = 120
+        Me.Label2.Text = "To"
+        Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'txtstartdate
+        '
+        Me.txtstartdate.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtstartdate.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.txtstartdate.Location = New System.Drawing.Point(79, 42)
+        Me.txtstartdate.MinDate = New Date(2001, 1, 1, 0, 0, 0, 0)
+        Me.txtstartdate.Name = "txtstartdate"
+        Me.txtstartdate.Size = New System.Drawing.Size(93, 23)
+        Me.txtstartdate.TabIndex = 1
+        '
+        'Label1
+        '
+        Me.Label1.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.DimGray
+        Me.Label1.Location = New System.Drawing.Point(14, 44)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(54, 23)
+        Me.Label1.TabIndex = 118
+        Me.Label1.Text = "From"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'btnpreview
+        '
+        Me.btnpreview.BackColor = System.Drawing.Color.FromArgb(CType(CType(12, Byte), Integer), CType(CType(61, Byte), Integer), CType(CType(127, Byte), Integer))
+        Me.btnpreview.FlatAppearance.BorderSize = 0
+        Me.btnpreview.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnpreview.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnpreview.ForeColor = System.Drawing.Color.White
+        Me.btnpreview.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnpreview.ImageKey = "save.png"
+        Me.btnpreview.Location = New System.Drawing.Point(117, 71)
+        Me.btnpreview.Name = "btnpreview"
+        Me.btnpreview.Size = New System.Drawing.Size(90, 32)
+        Me.btnpreview.TabIndex = 3
+        Me.btnpreview.Text = "PREVIEW"
+        Me.btnpreview.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.btnpreview.UseVisualStyleBackColor = False
+        '
+        'btncancel
+        '
+        Me.btncancel.BackColor = System.Drawing.Color.FromArgb(CType(CType(12, Byte), Integer), CType(CType(61, Byte), Integer), CType(CType(127, Byte), Integer))
+        Me.btncancel.FlatAppearance.BorderSize = 0
+        Me.btncancel.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btncancel.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btncancel.ForeColor = System.Drawing.Color.White
+        Me.btncancel.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btncancel.ImageKey = "close.png"
+        Me.btncancel.Location = New System.Drawing.Point(213, 71)
+        Me.btncancel.Name = "btncancel"
+        Me.btncancel.Size = New System.Drawing.Size(90, 32)
+        Me.btncancel.TabIndex = 4
+        Me.btncancel.Text = "CANCEL"
+        Me.btncancel.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.btncancel.UseVisualStyleBackColor = False
+        '
+        'imglstcrud
+        '
+        Me.imglstcrud.ImageStream = CType(resources.GetObject("imglstcrud.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.imglstcrud.TransparentColor = System.Drawing.Color.Transparent
+        Me.imglstcrud.Images.SetKeyName(0, "edit.png")
+        Me.imglstcrud.Images.SetKeyName(1, "plus.png")
+        Me.imglstcrud.Images.SetKeyName(2, "delete.png")
+        Me.imglstcrud.Images.SetKeyName(3, "save.png")
+        Me.imglstcrud.Images.SetKeyName(4, "close.png")
+        Me.imglstcrud.Images.SetKeyName(5, "blacksearch.png")
+        Me.imglstcrud.Images.SetKeyName(6, "print_good.JPG")
+        '
+        'imglstcontrolbox
+        '
+        Me.imglstcontrolbox.ImageStream = CType(resources.GetObject("imglstcontrolbox.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.imglstcontrolbox.TransparentColor = System.Drawing.Color.Transparent
+        Me.imglstcontrolbox.Images.SetKeyName(0, "close.png")
+        Me.imglstcontrolbox.Images.SetKeyName(1, "minimize.png")
+        '
+        'imglststatus
+        '
+        Me.imglststatus.ImageStream = CType(resources.GetObject("imglststatus.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.imglststatus.TransparentColor = System.Drawing.Color.Transparent
+        Me.imglststatus.Images.SetKeyName(0, "grey icon.png")
+        Me.imglststatus.Images.SetKeyName(1, "greeen icon.png")
+        Me.imglststatus.Images.SetKeyName(2, "red.png")
+        Me.imglststatus.Images.SetKeyName(3, "yellow.png")
+        '
+        'lblformtitlebar
+        '
+        Me.lblformtitlebar.BackColor = System.Drawing.Color.FromArgb(CType(CType(12, Byte), Integer), CType(CType(61, Byte), Integer), CType(CType(127, Byte), Integer))
+        Me.lblformtitlebar.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblformtitlebar.ForeColor = System.Drawing.Color.White
+        Me.lblformtitlebar.Location = New System.Drawing.Point(7, 7)
+        Me.lblformtitlebar.Name = "lblformtitlebar"
+        Me.lblformtitlebar.Size = New System.Drawing.Size(131, 23)
+        Me.lblformtitlebar.TabIndex = 7
+        Me.lblformtitlebar.Text = "Ledger Statements"
+        '
+        'pnltitlebar
+        '
+        Me.pnltitlebar.BackColor = System.Drawing.Color.FromArgb(CType(CType(12, Byte), Integer), CType(CType(61, Byte), Integer), CType(CType(127, Byte), Integer))
+        Me.pnltitlebar.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.pnltitlebar.Controls.Add(Me.lblformtitlebar)
+        Me.pnltitlebar.Controls.Add(Me.btnclose)
+        Me.pnltitlebar.Dock = System.Windows.Forms.DockStyle.Top
+        Me.pnltitlebar.Location = New System.Drawing.Point(0, 0)
+        Me.pnltitlebar.Name = "pnltitlebar"
+        Me.pnltitlebar.Size = New System.Drawing.Size(311, 33)
+        Me.pnltitlebar.TabIndex = 14
+        '
+        'btnclose
+        '
+        Me.btnclose.BackColor = System.Drawing.Color.FromArgb(CType(CType(12, Byte), Integer), CType(CType(61, Byte), Integer), CType(CType(127, Byte), Integer))
+        Me.btnclose.FlatAppearance.BorderSize = 0
+        Me.btnclose.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnclose.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnclose.ForeColor = System.Drawing.Color.White
+        Me.btnclose.ImageKey = "close.png"
+        Me.btnclose.ImageList = Me.imglstcontrolbox
+        Me.btnclose.Location = New System.Drawing.Point(282, 0)
+        Me.btnclose.Name = "btnclose"
+        Me.btnclose.Size = New System.Drawing.Size(22, 34)
+        Me.btnclose.TabIndex = 6
+        Me.btnclose.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnclose.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.btnclose.UseVisualStyleBackColor = False
+        '
+        'frmrptledgerstatements
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(311, 149)
+        Me.Controls.Add(Me.Panel2)
+        Me.Controls.Add(Me.pnltitlebar)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Name = "frmrptledgerstatements"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Ledger Statement Report"
+        Me.Panel2.ResumeLayout(False)
+        Me.pnltitlebar.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents txtenddate As DateTimePicker
+    Friend WithEvents Label2 As Label
+    Friend WithEvents txtstartdate As DateTimePicker
+    Friend WithEvents Label1 As Label
+    Friend WithEvents btnpreview As Button
+    Friend WithEvents btncancel As Button
+    Friend WithEvents imglstcrud As ImageList
+    Friend WithEvents imglstcontrolbox As ImageList
+    Friend WithEvents imglststatus As ImageList
+    Friend WithEvents lblformtitlebar As Label
+    Friend WithEvents pnltitlebar As Panel
+    Friend WithEvents btnclose As Button
+    Friend WithEvents cboaccounts As ComboBox
+    Friend WithEvents Label8 As Label
+End Class
