@@ -46,7 +46,7 @@ Public Class Banks
                 idx = idx + 1
             Next
 
-            With frmmain.usrctrlexpenses.usrctrlpagination
+            With frmmain.usrctrlexpenses.PaginationControl
                 .UsrCtrl = frmmain.usrctrlexpenses
                 .Page = mrequest.JsonPage
                 .TotalPages = mrequest.JsonTotalPages

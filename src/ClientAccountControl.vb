@@ -560,7 +560,7 @@ Public Class ClientAccountControl
 
     End Sub
 
-    Private Sub mnuchangeprofilephoto_Click(sender As Object, e As EventArgs)
+    Private Sub mnuchangeprofilephoto_Click(sender As Object, e As EventArgs) Handles mnuchangeprofilephoto.Click
         Try
             OpenFileDialog1.Filter = "JPG|*.jpg|PNG|*.png"
             OpenFileDialog1.FileName = ""
@@ -632,7 +632,7 @@ Public Class ClientAccountControl
             MsgBox(ex.Message, vbCritical, "Error")
         End Try
     End Sub
-    Private Sub mnudeletecharge_Click(sender As Object, e As EventArgs)
+    Private Sub mnudeletecharge_Click(sender As Object, e As EventArgs) Handles mnudeletecharge.Click
         Try
             If MsgBox("Are you sure that you want to delete the record?", vbQuestion + vbYesNo, "Confirm") = MsgBoxResult.Yes Then
                 Dim objjsonrequest As New JSONRequest
@@ -650,7 +650,7 @@ Public Class ClientAccountControl
             MsgBox(ex.Message, vbCritical, "Error")
         End Try
     End Sub
-    Private Sub mnueditcharge_Click(sender As Object, e As EventArgs)
+    Private Sub mnueditcharge_Click(sender As Object, e As EventArgs) Handles mnueditcharge.Click
         Try
             Dim objaccountcharge As New AccountCharges
             With objaccountcharge
@@ -674,8 +674,9 @@ Public Class ClientAccountControl
         End Try
     End Sub
 
-    Private Sub ViewClientsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ViewClientsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ViewClientsToolStripMenuItem.Click
         Try
+            Pagination.Page = 1
             ShowClientsToBusinesses()
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, "Error")
@@ -686,7 +687,7 @@ Public Class ClientAccountControl
         ctxmnumore.Show(Cursor.Position)
     End Sub
 
-    Private Sub AddClientToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub AddClientToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AddClientToolStripMenuItem.Click
         Try
             ' Closing first discards any open instance, so the parent id and name are set on a
             ' fresh form before it is shown.
@@ -699,7 +700,7 @@ Public Class ClientAccountControl
         End Try
     End Sub
 
-    Private Sub DeleteToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub DeleteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DeleteToolStripMenuItem.Click
         Try
             If MsgBox("Are you sure that you want to delete the record?", vbQuestion + vbYesNo, "Confirm") = MsgBoxResult.Yes Then
                 Dim objjsonrequest As New JSONRequest
@@ -714,7 +715,7 @@ Public Class ClientAccountControl
             MsgBox(ex.Message, vbCritical, "Error")
         End Try
     End Sub
-    Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem3.Click
         Try
             Dim objprofilephoto As New ProfilePhoto
             ' An empty string clears the stored photo. On the next load, LoadAccounts then shows
@@ -746,6 +747,7 @@ Public Class ClientAccountControl
 
     Private Sub ViewNextOfKinToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ViewNextOfKinToolStripMenuItem.Click
         Try
+            Pagination.Page = 1
             GetNextofKins()
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, "Error")
@@ -756,6 +758,7 @@ Public Class ClientAccountControl
         Try
             ' The next-of-kin list is shown first, so it is already on screen behind the create
             ' form.
+            Pagination.Page = 1
             GetNextofKins()
             frmcreatenextofkin.Close()
             frmcreatenextofkin.ClientId = ResourceId

@@ -55,7 +55,7 @@ Public Class Clients
                 inc += 1
             Next
 
-            With frmmain.usrctrlclients.usrctrlpagination
+            With frmmain.usrctrlclients.PaginationControl
                 .UsrCtrl = frmmain.usrctrlclients
                 .Page = jsonhttprequest.JsonPage
                 .TotalPages = jsonhttprequest.JsonTotalPages

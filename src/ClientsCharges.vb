@@ -57,7 +57,7 @@ Public Class ClientsCharges
                 inc += 1
             Next
 
-            With frmmain.usrctrlclientaccount.usrctrlpagination
+            With frmmain.usrctrlclientaccount.Pagination
                 .UsrCtrl = frmmain.usrctrlclientaccount
                 .Page = jsonhttprequest.JsonPage
                 .TotalPages = jsonhttprequest.JsonTotalPages

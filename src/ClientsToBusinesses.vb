@@ -49,7 +49,7 @@ Public Class ClientsToBusinesses
 
             ' This uses the same pagination control as ClientsCharges, so whichever list loaded
             ' last sets the page shown.
-            With frmmain.usrctrlclientaccount.usrctrlpagination
+            With frmmain.usrctrlclientaccount.Pagination
                 .UsrCtrl = frmmain.usrctrlclientaccount
                 .Page = jsonhttprequest.JsonPage
                 .TotalPages = jsonhttprequest.JsonTotalPages

@@ -73,7 +73,7 @@ Public Class ClientsTransactions
             Next
             ' The pager is set after the rows, so "Page 2 of 5" always reflects the request just
             ' made.
-            With frmmain.usrctrlclientaccount.usrctrlpagination
+            With frmmain.usrctrlclientaccount.Pagination
                 .UsrCtrl = frmmain.usrctrlclientaccount
                 .Page = ObjJSONRequest.JsonPage
                 .TotalPages = ObjJSONRequest.JsonTotalPages

@@ -442,7 +442,13 @@ Public Class CreateExpenseControl
     End Class
 
     Private Sub btncancel_Click(sender As Object, e As EventArgs) Handles btncancel.Click
-
+        With frmmain.usrctrlexpenses
+            .ResourceType = "EXPENSES"
+            .LoadDefaults()
+            .GetRecords()
+            .BringToFront()
+            frmmain.lblmenuhighlighter.Top = frmmain.btnexpenses.Top
+        End With
     End Sub
 
     Private Sub txtdate_ValueChanged(sender As Object, e As EventArgs) Handles txtdate.ValueChanged

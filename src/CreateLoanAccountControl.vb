@@ -356,7 +356,7 @@ Public Class CreateLoanAccountControl
 
                 'Set a place holder
                 txtprincipalplaceholder.Text = vProduct("currency_code") & " " & Math.Round(CDbl(vProduct("min_principal")), 2) & " - " & Math.Round(CDbl(vProduct("max_principal")), 2)
-                txtinterestplaceholder.Text = Math.Round(CDbl(vProduct("min_annual_interest_rate")), 2) & "% -" & Math.Round(CDbl(vProduct("min_annual_interest_rate")), 2) & "%"
+                txtinterestplaceholder.Text = Math.Round(CDbl(vProduct("min_annual_interest_rate")), 2) & "% -" & Math.Round(CDbl(vProduct("max_annual_interest_rate")), 2) & "%"
 
                 If vProduct("repayment_frequency") = "WEEKLY" Then
                     txtrepaymentsplaceholder.Text = vProduct("min_repayments") & " - " & vProduct("max_repayments") & " WEEKS"

@@ -118,7 +118,7 @@ Public Class CreateSavingsAccountControl
             With savingsproduct.Product
                 ' The amount is rounded to 2 places, so 100000 shows as "KES 100,000.00".
                 txtmaxamountperwithdrawal.Text = .Item("currency_code") & " " & Format(Math.Round(CDbl(.Item("max_amount_per_withdrawal")), 2), "#,##0.00")
-                txtminoperatingbalance.Text = .Item("currency_code") & " " & Format(Math.Round(CDbl(.Item("max_amount_per_withdrawal")), 2), "#,##0.00")
+                txtminoperatingbalance.Text = .Item("currency_code") & " " & Format(Math.Round(CDbl(.Item("min_operating_balance")), 2), "#,##0.00")
                 txtdormancyperiod.Text = .Item("currency_code") & " " & Format(Math.Round(CDbl(.Item("max_amount_per_withdrawal")), 2), "#,##0.00")
                 lblproductdescription.Text = .Item("product_description")
                 txtannualinterestrate.Text = .Item("annual_interest_rate") & "%"

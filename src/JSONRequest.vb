@@ -49,6 +49,7 @@ Public Class JSONRequest
             ' The body is empty, so the credentials travel only in AuthenticationCredentials.
             ' frmlogin is passed here, while every other call passes frmmain.
             httprequest.SendRequest(BaseURL & "/" & ResourcePath, "", frmlogin, "POST") 'Send the user details and Await Authentication
+            Me.HttpStatusCode = httprequest.HttpStatusCode
             Me.JsonObj = httprequest.JsonData
             Me.RawData = httprequest.RawData
         Catch ex As Exception
@@ -63,6 +64,7 @@ Public Class JSONRequest
     Public Sub CreateRecord(ByVal strparams As String)
         Try
             httprequest.SendRequest(BaseURL & "/" & ResourcePath, strparams, frmmain, "POST")
+            Me.HttpStatusCode = httprequest.HttpStatusCode
             Me.JsonObj = httprequest.JsonData
             Me.RawData = httprequest.RawData
         Catch ex As Exception
@@ -81,6 +83,7 @@ Public Class JSONRequest
             ' BaseURL/journal_entries/15. The Double is turned into text using the current
             ' culture.
             httprequest.SendRequest(BaseURL & "/" & ResourcePath & "/" & dblresourceid, strparams, frmmain, "PUT")
+            Me.HttpStatusCode = httprequest.HttpStatusCode
             Me.JsonObj = httprequest.JsonData
             Me.RawData = httprequest.RawData
         Catch ex As Exception
@@ -95,6 +98,7 @@ Public Class JSONRequest
     Public Sub GetRecord(ByVal dblresourceid As Double)
         Try
             httprequest.SendRequest(BaseURL & "/" & ResourcePath & "/" & dblresourceid, "", frmmain, "GET")
+            Me.HttpStatusCode = httprequest.HttpStatusCode
             Me.JsonObj = httprequest.JsonData
             Me.RawData = httprequest.RawData
         Catch ex As Exception
@@ -110,9 +114,11 @@ Public Class JSONRequest
             ' strparams is appended as given, so it must already be a query string such as
             ' "page=2". An empty value leaves a trailing "?".
             httprequest.SendRequest(BaseURL & "/" & ResourcePath & "?" & strparams, "", frmmain, "GET")
+            Me.HttpStatusCode = httprequest.HttpStatusCode
             ' Only this method fills JsonArray and the paging fields. It leaves JsonObj as the
             ' last single-record call set it.
-            Me.JsonArray = httprequest.JsonData
+            ' Mono's serializer gives an ArrayList for a JSON array where .NET gives Object().
+            Me.JsonArray = If(TypeOf httprequest.JsonData Is ArrayList, httprequest.JsonData.ToArray(), httprequest.JsonData)
             Me.JsonRecordCount = httprequest.JsonRecordCount
             Me.JsonPage = httprequest.JsonPage
             Me.JsonPerPage = httprequest.JsonPerPage
@@ -131,6 +137,7 @@ Public Class JSONRequest
     Public Sub DeleteRecord(ByVal dblresourceid As Double)
         Try
             httprequest.SendRequest(BaseURL & "/" & ResourcePath & "/" & dblresourceid, "", frmmain, "DELETE")
+            Me.HttpStatusCode = httprequest.HttpStatusCode
             Me.JsonObj = httprequest.JsonData
             Me.RawData = httprequest.RawData
         Catch ex As Exception

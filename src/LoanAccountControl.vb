@@ -264,7 +264,7 @@ Public Class LoanAccountControl
         End Try
     End Sub
 
-    Private Sub lblaccountstatus_Click(sender As System.Object, e As System.EventArgs) Handles lblaccountstatus.Click
+    Private Sub lblaccountstatus_Click(sender As System.Object, e As System.EventArgs) Handles lblaccountstatus.Click, ToolStripMenuItem2.Click
         ' Closes any open instance first, because ShowDialog throws on a form that is already
         ' visible.
         frmaccountstatus.Close()

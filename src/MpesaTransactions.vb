@@ -38,8 +38,8 @@ Public Class MpesaTransactions
                         .Add(item("account_no"))
                         ' CDbl throws on a non-numeric amount. The catch rethrows, and rows
                         ' already added stay in the list.
-                        .Add(Format(CDbl(item("amount")), "#, ##0.00"))
-                        .Add(Format(CDbl(item("mpesa_account_balance")), "#, ##0.00"))
+                        .Add(Format(CDbl(item("amount")), "#,##0.00"))
+                        .Add(Format(CDbl(item("mpesa_account_balance")), "#,##0.00"))
                     End With
                 End With
                 n += 1

@@ -49,7 +49,7 @@ Public Class NextOfKins
             Next
 
             ' This list's pager belongs to the client account control, not the extensions control.
-            With frmmain.usrctrlclientaccount.usrctrlpagination
+            With frmmain.usrctrlclientaccount.Pagination
                 .UsrCtrl = frmmain.usrctrlclientaccount
                 .Page = http.JsonPage
                 .TotalPages = http.JsonTotalPages

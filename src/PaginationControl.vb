@@ -41,6 +41,8 @@ Public Class PaginationControl
                     frmmain.usrctrlclientaccount.ShowCharges()
                 ElseIf frmmain.usrctrlclientaccount.DisplayMode = "NEXT OF KINS" Then
                     frmmain.usrctrlclientaccount.GetNextofKins()
+                ElseIf frmmain.usrctrlclientaccount.DisplayMode = "CLIENTS TO BUSINESSES" Then
+                    frmmain.usrctrlclientaccount.ShowClientsToBusinesses()
                 End If
             Case "usrctrlsavingsaccount"
                 If frmmain.usrctrlsavingsaccount.DisplayMode = "TRANSACTIONS" Then
@@ -51,6 +53,8 @@ Public Class PaginationControl
                     frmmain.usrctrlsavingsaccount.ShowStandingInstructions()
                 ElseIf frmmain.usrctrlsavingsaccount.DisplayMode = "CHARGES" Then
                     frmmain.usrctrlsavingsaccount.ShowCharges()
+                ElseIf frmmain.usrctrlsavingsaccount.DisplayMode = "NOTES" Then
+                    frmmain.usrctrlsavingsaccount.ShowNotes()
                 End If
             Case "usrctrlloanaccount"
                 If frmmain.usrctrlloanaccount.DisplayMode = "TRANSACTIONS" Then

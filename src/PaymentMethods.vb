@@ -41,7 +41,7 @@ Public Class PaymentMethods
             Next
 
             ' Paging for this list is shown on the expenses control.
-            With Frmmain.usrctrlexpenses.usrctrlpagination
+            With Frmmain.usrctrlexpenses.PaginationControl
                 .UsrCtrl = Frmmain.usrctrlexpenses
                 .Page = o.JsonPage
                 .TotalPages = o.JsonTotalPages

@@ -467,7 +467,7 @@ Public Class SavingsAccountControl
         End Try
     End Sub
 
-    Private Sub lblaccountstatus_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lblaccountstatus.Click
+    Private Sub lblaccountstatus_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lblaccountstatus.Click, ToolStripMenuItem2.Click
         ' Closing the shared form first means an open copy from an earlier call does not keep the
         ' old account when it is shown again.
         frmaccountstatus.Close()
@@ -512,11 +512,13 @@ Public Class SavingsAccountControl
     End Sub
 
     Private Sub ViewStandingInstructionsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ViewStandingInstructionsToolStripMenuItem.Click
+        Me.usrctrlpagination.Page = 1
         ShowStandingInstructions()
     End Sub
     Private Sub CreateAStandingInstructionToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CreateAStandingInstructionToolStripMenuItem.Click
         ' The standing instructions list is shown first, then the create form opens without
         ' blocking this control.
+        Me.usrctrlpagination.Page = 1
         ShowStandingInstructions()
         frmcreatestandinginstructions.Close()
         frmcreatestandinginstructions.AccountId = Me.ResourceId

@@ -310,7 +310,7 @@ Public Class SharesAccountControl
         End Try
     End Sub
 
-    Private Sub lblaccountstatus_Click(sender As Object, e As EventArgs) Handles lblaccountstatus.Click
+    Private Sub lblaccountstatus_Click(sender As Object, e As EventArgs) Handles lblaccountstatus.Click, ToolStripMenuItem2.Click
         Try
             ' Closing first makes the dialog take the values set below rather than any left from
             ' an earlier account.

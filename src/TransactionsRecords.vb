@@ -50,7 +50,7 @@ Public Class Expenses
             Next
             ' Paging state comes from the response, so the navigation label matches the page
             ' actually returned.
-            With My.Forms.frmmain.usrctrlexpenses.usrctrlpagination
+            With My.Forms.frmmain.usrctrlexpenses.PaginationControl
                 .UsrCtrl = My.Forms.frmmain.usrctrlexpenses
                 .Page = oReq.JsonPage
                 .TotalPages = oReq.JsonTotalPages

@@ -38,7 +38,7 @@ Public Class Vendors
             Next
             ' The pager updated here belongs to the expenses control, and its label reads like
             ' "Page 2 of 5" from the response.
-            With frmmain.usrctrlexpenses.usrctrlpagination
+            With frmmain.usrctrlexpenses.PaginationControl
                 .UsrCtrl = frmmain.usrctrlexpenses
                 .Page = objReq.JsonPage
                 .TotalPages = objReq.JsonTotalPages

@@ -108,7 +108,7 @@ Public Class frmapplycharge
                 Exit Sub
             End If
 
-            If cbocharges.Text = "" Or cbocharges.Text = "--NOT SELECTED--" Then
+            If cbocharges.Text = "" Or cbocharges.Text = "SELECT CHARGE" Then
                 MsgBox("Please select a charge.", MsgBoxStyle.Critical, "Validation")
                 cbocharges.Focus()
                 Exit Sub

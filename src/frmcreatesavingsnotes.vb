@@ -69,6 +69,7 @@ Public Class frmcreatesavingsnotes
                     Close()
                 End If
                 With frmmain.usrctrlsavingsaccount
+                    .usrctrlpagination.Page = 1
                     .ShowNotes()
                 End With
             End If

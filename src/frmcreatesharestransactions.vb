@@ -26,11 +26,11 @@ Public Class frmcreatesharestransactions
 
             'Add the payment methods to combobox cbopaymentmethods
             Dim cboPaymentMethods As New PaymentMethods
-            cboPaymentMethods.PopulateCombobox(cbopaymentmethods, "SELECT PAYMENT METHOD")
+            cboPaymentMethods.PopulateCombobox(Me.cbopaymentmethods, "SELECT PAYMENT METHOD")
 
             'Add the banks to cbobanks combobox
             Dim cboBanks As New Banks
-            cboBanks.PopulateCombobox(cbobanks, "SELECT BANK")
+            cboBanks.PopulateCombobox(Me.cbobanks, "SELECT BANK")
 
             txtpaymentrefno.Text = ""
             txtdate.Value = Now()

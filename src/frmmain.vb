@@ -120,7 +120,8 @@ Public Class frmmain
 
 
     Private Sub btndashboard_Click(sender As Object, e As EventArgs) Handles btndashboard.Click
-
+        usrctrldashboard.BringToFront()
+        lblmenuhighlighter.Top = btndashboard.Top
     End Sub
 
 

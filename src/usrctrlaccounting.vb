@@ -191,6 +191,9 @@ Public Class usrctrlaccounting
                 strFilter = strFilter & "&search=" & urlencode(txtsearch.Text)
             End If
 
+            ' office ("ALL OFFICES" is 0)
+            If cbooffices.SelectedValue <> 0 Then strFilter = strFilter & "&office_id=" & urlencode(cbooffices.SelectedValue)
+
             ' page
             strFilter = strFilter & "&page=" & urlencode(usrctrlpagination.Page)
 

@@ -200,6 +200,7 @@ Public Class usrctrlaccounts
                     ' The selected row's Tag is passed as the account id. With no row selected,
                     ' SelectedItems(0) throws and the catch shows the message.
                     .ResourceId = lstrecords.SelectedItems(0).Tag
+                    .usrctrlpagination.Page = 1
                     .ShowAccount()
                 End With
 
@@ -207,12 +208,14 @@ Public Class usrctrlaccounts
                 With frmmain.usrctrlsharesaccount
                     .BringToFront()
                     .ResourceId = lstrecords.SelectedItems(0).Tag
+                    .usrctrlpagination.Page = 1
                     .ShowAccount()
                 End With
             ElseIf ResourceType = "LOANS" Then
                 With frmmain.usrctrlloanaccount
                     .BringToFront()
                     .ResourceId = lstrecords.SelectedItems(0).Tag
+                    .usrctrlpagination.Page = 1
                     .ShowAccount()
                 End With
             End If

@@ -70,7 +70,7 @@ Public Class usrctrlcharges
     Private Sub cboappliesto_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboappliesto.SelectedIndexChanged
         Try
             If BlnReady Then
-                Page = 1
+                usrctrlpagination.Page = 1
                 GetRecords()
             End If
         Catch ex As Exception
@@ -80,7 +80,7 @@ Public Class usrctrlcharges
     Private Sub cbochargetype_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbochargetype.SelectedIndexChanged
         Try
             If BlnReady Then
-                Page = 1
+                usrctrlpagination.Page = 1
                 GetRecords()
             End If
         Catch ex As Exception
