@@ -40,8 +40,9 @@ Friend Module Ui
         listener.Stop()
         Dim root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
         Dim exe As String = Path.Combine(root, "stubs", "Server", "bin", "Debug", "net48", "Server.exe")
-        Dim server As Process = Process.Start(New ProcessStartInfo("mono", """" & exe & """ " & port) With {.UseShellExecute = False})
-        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() If Not server.HasExited Then server.Kill()
+        Dim server As Process = Process.Start(New ProcessStartInfo("mono", """" & exe & """ " & port) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        server.BeginOutputReadLine()
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() If Not server.HasExited Then server.Kill()
         ServerUrl = "http://127.0.0.1:" & port
         For i = 1 To 100
             Try
