@@ -362,8 +362,9 @@ Public Class LoanAccountControl
 
     Private Sub ScheduleToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ScheduleToolStripMenuItem.Click
         Try
-            ' This reloads only the current schedule page. The report then holds just the rows on
+            ' This reloads the schedule from its first page. The report then holds just the rows on
             ' that page.
+            usrctrlpagination.Page = 1
             ShowSchedule()
 
             Dim mydatatable As New DataTable("dtloanschedule")
@@ -433,7 +434,7 @@ Public Class LoanAccountControl
             viewer.RefreshReport()
 
             With frmmain
-                .usrctrlreportviewer.lblreporttile.Text = "Ledger Statement"
+                .usrctrlreportviewer.lblreporttile.Text = "Loan Schedule"
                 .usrctrlreportviewer.BringToFront()
             End With
         Catch ex As Exception

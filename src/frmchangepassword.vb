@@ -42,7 +42,7 @@ Public Class frmchangepassword
                 ' If this throws, the catch reports it and the form stays open.
                 jreq.UpdateRecord(0, result)
                 MsgBox("The password was updated.", MsgBoxStyle.Information, "Success")
-                Me.Dispose()
+                Me.Close()
             End If
 
         Catch ex As Exception

@@ -49,12 +49,18 @@ Public Class frmcreateclient
         txtbusinessname.Enabled = blnbusiness
     End Sub
 
-    ' The form is disposed, not only hidden, so the next Add or Edit starts from an empty form.
     Private Sub btncancel_Click(sender As Object, e As EventArgs) Handles btncancel.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnclose_Click(sender As Object, e As EventArgs) Handles btnclose.Click
+        Me.Close()
+    End Sub
+
+    ' A closed dialog is only hidden, so the form is disposed once closed and the next Add or Edit
+    ' starts from an empty form. Disposing it inside the dialog instead leaves the main window
+    ' disabled under Mono.
+    Private Sub frmcreateclient_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose()
     End Sub
     Private Sub pnltitlebar_MouseMove(sender As Object, e As MouseEventArgs) Handles pnltitlebar.MouseMove
@@ -193,14 +199,14 @@ Public Class frmcreateclient
                 btnsave.Enabled = True
 
                 MsgBox("The client # " & instance_of_json_request.JsonObj("client_id") & " was created succesfully", MsgBoxStyle.Information, "Success")
-                Me.Dispose()
+                Me.Close()
                 frmmain.usrctrlclients.GetRecords()
             ElseIf btnsave.Text = "&UPDATE" Then
                 instance_of_json_request.UpdateRecord(Me.ResourceId, final_json_object)
                 btnsave.Enabled = True
 
                 MsgBox("The client # " & instance_of_json_request.JsonObj("client_id") & " was updated succesfully.", MsgBoxStyle.Information, "Success")
-                Me.Dispose()
+                Me.Close()
                 frmmain.usrctrlclients.GetRecords()
             End If
 

@@ -73,7 +73,7 @@ Public Class frmrptbalancesheet
             ' Income and expense are totalled in a first pass over every row so that accumulated
             ' profit is known before the equity table is built. Income counts as credit minus
             ' debit, expense as debit minus credit.
-            For Each row In apicall.JsonArray()
+            For Each row In apicall.JsonArray
                 If row("gl_account_type_name") = "INCOME" Then
                     income_balance = income_balance + row("credit") - row("debit")
                 End If
@@ -82,7 +82,7 @@ Public Class frmrptbalancesheet
                 End If
             Next
 
-            For Each row In apicall.JsonArray()
+            For Each row In apicall.JsonArray
                 If row("gl_account_type_name") = "ASSET" Then
                     Dim dr As DataRow = dtdebit.NewRow()
                     dr("gl_account_id") = row("gl_account_id")
@@ -102,7 +102,7 @@ Public Class frmrptbalancesheet
                 End If
             Next
 
-            For Each row In apicall.JsonArray()
+            For Each row In apicall.JsonArray
                 If row("gl_account_type_name") = "LIABILITY" Then
                     Dim dr As DataRow = dtcredit.NewRow()
                     dr("gl_account_id") = row("gl_account_id")
@@ -120,7 +120,7 @@ Public Class frmrptbalancesheet
                 End If
             Next
 
-            For Each row In apicall.JsonArray()
+            For Each row In apicall.JsonArray
                 If row("gl_account_type_name") = "EQUITY" Then
                     Dim dr As DataRow = dtQuestion.NewRow()
                     dr("gl_account_id") = row("gl_account_id")

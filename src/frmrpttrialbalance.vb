@@ -32,7 +32,7 @@ Public Class frmrpttrialbalance
                 .Columns.Add("sort_order")
             End With
             Dim dr As DataRow
-            For Each dritem In objjsondata.JsonArray()
+            For Each dritem In objjsondata.JsonArray
                 dr = dt.NewRow()
                 dr("gl_account_id") = dritem("gl_account_id")
                 dr("gl_account_name") = dritem("gl_account_name")
