@@ -353,7 +353,8 @@ Public Class CreateExpenseControl
 
     Private Sub dtgrdexpenseitems_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dtgrdexpenseitems.CellValueChanged
         Try
-            CalculateTotal()
+            ' TOTAL (column 4) is written by CalculateTotal itself; recalculating on it never ends under Mono.
+            If e.ColumnIndex <> 4 Then CalculateTotal()
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, "Error")
         End Try

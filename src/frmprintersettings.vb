@@ -47,8 +47,10 @@ Public Class frmprintersettings
                 MsgBox("Please enter a number for the tickets copies.", vbCritical, "Validation")
                 txtcopies.Focus()
             Else
-                ' The bindings already copied each change into My.Settings; this only persists
-                ' them.
+                ' Under Mono the combo bindings do not copy a choice into My.Settings, so both
+                ' are copied here; the copies box binding does.
+                My.Settings.DefaultThermalPrinter = cboprinters.Text
+                My.Settings.PrintReceipts = cboprintreceipts.Text
                 My.Settings.Save()
                 Me.Close()
                 MsgBox("Printer settings saved succesfully.", vbInformation, "Success")

@@ -4,7 +4,6 @@
 ' a payment (P) is a credit, and a reversal (RC / RP) is the opposite row. Unpaid charges = debits - credits.
 Module Clients
     Public ClientsDef As ResourceDef
-    Public ChargesDef As ResourceDef
     Public TransactionsDef As ResourceDef
 
     ''' <summary>client_type_id 1 is a person; any other type is a business (frmcreateclient's texts).</summary>
@@ -33,7 +32,7 @@ Module Clients
          .Join("country_id", "countries", "country_name") _
          .Join("status_type_id", "status_types", "status_type_name"))
 
-        ChargesDef = Api.Crud(New ResourceDef With {.Name = "clients_charges", .IdField = "client_charge_id", .Label = "client charge",
+        Api.Crud(New ResourceDef With {.Name = "clients_charges", .IdField = "client_charge_id", .Label = "client charge",
             .SearchColumns = {"charge_name", "charge_type"},
             .NoUpdate = {"client_id", "charge_id"},
             .Defaults = New Row From {{"is_active", "Y"}}, .DefaultSort = "-transaction_date, -client_charge_id",

@@ -71,7 +71,8 @@ Module Reports
     ''' <summary>
     ''' Every account of the kind (office_id / account_id when sent) that has rows up to end_date, with
     ''' its client's name and address and its transactions: first "BALANCE B/FWD" holding the balance
-    ''' before start_date, then the period's rows in date order (the client adds up the running balance).
+    ''' before start_date, then the period's rows in date order (the client adds up the running balance);
+    ''' rows that move nothing (the charge rows of a share trade, whose amount is money, not shares) are left out.
     ''' </summary>
     Private Function Statements(req As ApiRequest, kind As String) As List(Of Row)
         If req.Verb <> "GET" Then Throw Api.Fail(405, "Statements can only be read.")

@@ -151,7 +151,9 @@ Public Class AccountingTests
                            Dim row = .dtgrdexpenseitems.Rows(.dtgrdexpenseitems.Rows.Add())
                            row.Cells(0).Value = CInt(lines(n, 0))
                            row.Cells(1).Value = description
+                           row.Cells(3).Value = ""
                            If lines(n, 1) > 0 Then row.Cells(2).Value = CStr(lines(n, 1)) Else row.Cells(3).Value = CStr(lines(n, 2))
+                           .dtgrdexpenseitems.CurrentCell = row.Cells(1)
                        Next
                        .btnsave.PerformClick()
                    End With
@@ -367,6 +369,7 @@ Public Class AccountingTests
                        row.Cells(1).Value = "RENT"
                        row.Cells(2).Value = CStr(quantity)
                        row.Cells(3).Value = "100"
+                       .dtgrdexpenseitems.CurrentCell = row.Cells(1)
                        .txtshippingamount.Text = "10"
                        .btnsave.PerformClick()
                    End With

@@ -81,10 +81,12 @@ Public Class ReportsTests
     End Function
 
     ''' <summary>A DEVELOPMENT LOAN (2% fee at disbursal) of 10,000 at 12% of a new client, taken and disbursed on
-    ''' 2024-01-05 with monthly repayments from 2024-02-05 (loan officer: the admin), paid 1,500 on 2024-02-10.</summary>
-    Private Shared Function Loan(repayments As Integer) As Integer
+    ''' 2024-01-05 with monthly repayments from 2024-02-05 (loan officer: the admin), paid 1,500 on 2024-02-10;
+    ''' or only approved.</summary>
+    Private Shared Function Loan(repayments As Integer, Optional disburse As Boolean = True) As Integer
         Dim id = CInt(Create("loans_accounts", Body("product_id", 1, "client_id", NewClient("LN" & Unique()), "created_on", "2024-01-05", "principal", 10000,
                              "annual_interest_rate", 12, "first_repayment_date", "2024-02-05", "repayments", repayments, "loan_officer_id", 1))("account_id"))
+        If Not disburse Then Return id
         Create("loans_accounts_disbursals", Cash(id, "2024-01-05", "D", 9800))
         Create("loans_accounts_transactions", Cash(id, "2024-02-10", "P", 1500))
         Return id
@@ -126,8 +128,10 @@ Public Class ReportsTests
     Private Shared Sub Preview(fill As Action)
         Dim before = Ui.Messages.Count
         Ui.Run(fill)
-        Dim shown = String.Join(" / ", Ui.Messages.Skip(before))
-        Assert.True(shown = "", shown)
+        SyncLock Ui.Messages
+            Dim shown = String.Join(" / ", Ui.Messages.Skip(before))
+            Assert.True(shown = "", shown)
+        End SyncLock
     End Sub
 
     Private Shared Function Title() As String
@@ -388,7 +392,7 @@ Public Class ReportsTests
     <Fact>
     Public Sub LoanArrearsShowWhatIsOverdue()
         Ui.SignIn()
-        Dim id = Loan(6)
+        Dim id = Loan(6), approved = Loan(6, disburse:=False)
         Dim owed = 10000 + Interest(id)
         Open("lbldailysummaryreport")
         Preview(Sub()
@@ -404,6 +408,8 @@ Public Class ReportsTests
         Dim money = Function(d As Double) d.ToString("#,##0.00")
         Assert.Equal({"10,000.00|" & money(owed) & "|1,500.00|" & money(owed - 1500) & "|" & money(owed - 1500)},
                      Lines("dtloanarrears", "account_id", id, "principal", "loan_amount", "total_payments", "account_balance", "late_amount"))
+        ' A loan not yet disbursed owes nothing, whatever its schedule says.
+        Assert.Empty(Lines("dtloanarrears", "account_id", approved, "late_amount"))
     End Sub
 
     <Fact>

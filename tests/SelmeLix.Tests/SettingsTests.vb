@@ -51,10 +51,10 @@ Public Class SettingsTests
                End Sub)
     End Sub
 
-    ''' <summary>Waits until a modal form is closed and its loop has ended (Mono re-enables the main
-    ''' window only then; a modal opened before that fails).</summary>
+    ''' <summary>Waits until a modal form is closed and its loop has ended (under Mono the
+    ''' loop ends a little after the form hides; showing it again before that fails).</summary>
     Private Shared Sub Closed(form As Func(Of Form))
-        Ui.WaitUntil(Function() Not form().Visible AndAlso Ui.App.frmmain.Enabled)
+        Ui.WaitUntil(Function() Not form().Visible AndAlso Not form().Modal)
     End Sub
 
     ''' <summary>Opens a modal create form with its ADD button, fills it and saves; returns the messages shown.</summary>
