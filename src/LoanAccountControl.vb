@@ -338,6 +338,8 @@ Public Class LoanAccountControl
 
     Private Sub mnueditcharge_Click(sender As System.Object, e As System.EventArgs) Handles mnueditcharge.Click
         Try
+            ' A fresh form, so the update mode set below does not stay on the one ADD CHARGE shows.
+            frmapplycharge.Dispose()
             With frmapplycharge
                 .AppliesTo = "LOANS"
                 .Show()

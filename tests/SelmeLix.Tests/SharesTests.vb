@@ -44,8 +44,6 @@ Public Class SharesTests
                    End With
                End Sub)
         Ui.WaitUntil(Function() Not Ui.App.frmcreateclient.Visible)
-        ' Under Mono a dialog that disposes itself inside ShowDialog leaves its owner disabled.
-        Ui.Run(Sub() Ui.App.frmmain.Enabled = True)
         Return IdIn(Ui.LastMessage())
     End Function
 

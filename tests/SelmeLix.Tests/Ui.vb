@@ -117,7 +117,15 @@ Friend Module Ui
 
     ''' <summary>Signs in once through the login form, as a user does.</summary>
     Public Sub SignIn()
-        If signedIn Then Return
+        ' A dialog that a failed test left open is closed, so it does not hold up the next test.
+        If signedIn Then
+            Run(Sub()
+                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                        If f.Visible AndAlso f.Modal Then f.Close()
+                    Next
+                End Sub)
+            Return
+        End If
         Start()
         Run(Sub()
                 With App.frmlogin
