@@ -34,6 +34,9 @@ Public Class ThermalReceipts
             Dim TextFormatter As StringFormat = New StringFormat
             TextFormatter.Alignment = StringAlignment.Center
             TextFormatter.LineAlignment = StringAlignment.Center
+            ' Under Mono the printed text comes out larger than MeasureString sizes its box, so the
+            ' boxes must not clip it.
+            TextFormatter.FormatFlags = StringFormatFlags.NoClip
 
             Dim vertical_offset = 0
             Dim TextToDraw As String
