@@ -35,6 +35,8 @@ Public Class CreateExpenseControl
             Dim bank As New Banks
             bank.PopulateCombobox(cbobanks, "SELECT BANK")
 
+            ' Under Mono a cell still in edit mode makes Columns.Clear throw (index out of range).
+            dtgrdexpenseitems.CancelEdit()
             ' Clearing columns and rows first lets LoadDefaults run again without duplicating the
             ' five columns.
             dtgrdexpenseitems.Columns.Clear()

@@ -15,6 +15,8 @@ Public Class CreateJournalEntryControl
 
             btnsave.Text = "&SAVE"
 
+            ' Under Mono a cell still in edit mode makes Columns.Clear throw (index out of range).
+            dtgrdexpenseitems.CancelEdit()
             dtgrdexpenseitems.Columns.Clear()
             dtgrdexpenseitems.Rows.Clear()
             dtgrdexpenseitems.AllowUserToAddRows = True

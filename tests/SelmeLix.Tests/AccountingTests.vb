@@ -472,6 +472,7 @@ Public Class AccountingTests
         Dim rows = Ui.Read(Function()
                                Dim screen = Ui.App.frmmain.usrctrlextensions
                                Ui.App.frmmain.btnextensions.PerformClick()
+                               Search(screen, screen.txtsearch, "")
                                Assert.Equal(3, screen.lstrecords.Items.Count)
                                Search(screen, screen.txtsearch, "QKA1B2C3D4")
                                Return ListRows(screen.lstrecords)
