@@ -98,7 +98,7 @@ Public Class LoansTests
                        If .Visible Then .Close()
                    End With
                End Sub)
-        Ui.WaitUntil(Function() Not Ui.App.frmcreatetransaction.Visible AndAlso Ui.App.frmmain.Enabled)
+        Ui.WaitUntil(Function() Not Ui.App.frmcreatetransaction.Visible AndAlso Not Ui.App.frmcreatetransaction.Modal AndAlso Ui.App.frmmain.Enabled)
         Return Since(before)
     End Function
 

@@ -94,7 +94,7 @@ Public Class SharesTests
                        If .Visible Then .Close()
                    End With
                End Sub)
-        Ui.WaitUntil(Function() Not Ui.App.frmcreatesharestransactions.Visible)
+        Ui.WaitUntil(Function() Not Ui.App.frmcreatesharestransactions.Visible AndAlso Not Ui.App.frmcreatesharestransactions.Modal)
     End Sub
 
     Private Shared Function Shares() As String
