@@ -116,8 +116,7 @@ Module Loans
     End Function
 
     Private Function StatusId(name As String) As Integer
-        Dim s = Db.Rows("status_types").FirstOrDefault(Function(r) Db.Same(r.V("applies_to"), "LOANS") AndAlso Db.Same(r.V("status_type_name"), name))
-        Return If(s Is Nothing, 0, s.Int("status_type_id"))
+        Return Clients.StatusId("LOANS", name)
     End Function
 
 #End Region

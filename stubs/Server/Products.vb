@@ -118,4 +118,16 @@ Module Products
         rec("accounting_mappings") = result
     End Sub
 
+    ''' <summary>A new account gets the charges its product lists (nothing is taken yet).</summary>
+    Public Sub CopyCharges(productTable As String, accountChargesTable As String, account As Row)
+        Dim product = Db.Find(productTable, "product_id", account.V("product_id"))
+        For Each chargeId In Db.IdList(product.V("charges"))
+            Dim charge = Db.Find("charges", "charge_id", chargeId)
+            If charge Is Nothing Then Continue For
+            Db.Insert(accountChargesTable, "account_charge_id", New Row From {
+                {"account_id", account("account_id")}, {"charge_id", chargeId}, {"transaction_date", Db.DateText(Db.AsDate(account.V("created_on")))},
+                {"amount_or_rate", Db.AsNumber(charge.V("amount_or_rate"))}, {"is_active", "Y"}, {"created_on", Db.NowText()}})
+        Next
+    End Sub
+
 End Module

@@ -84,8 +84,7 @@ Module Savings
     End Function
 
     Private Function StatusId(name As String) As Integer
-        Dim s = Db.Rows("status_types").FirstOrDefault(Function(r) Db.Same(r.V("applies_to"), "SAVINGS") AndAlso Db.Same(r.V("status_type_name"), name))
-        Return If(s Is Nothing, 0, s.Int("status_type_id"))
+        Return Clients.StatusId("SAVINGS", name)
     End Function
 
     Private Function ProductOf(account As Row) As Row
@@ -110,17 +109,8 @@ Module Savings
         If rec.Text("auto_pay_off_interest") <> "Y" AndAlso rec.Text("auto_pay_off_interest") <> "N" Then Throw Api.Fail(400, "Please select the correct interest plan.")
     End Sub
 
-    ''' <summary>A new account gets the charges its product lists (nothing is taken yet).</summary>
     Private Sub CopyProductCharges(req As ApiRequest, rec As Row, old As Row)
-        If old IsNot Nothing Then Return
-        Dim product = Db.Find("savings_products", "product_id", rec.V("product_id"))
-        For Each chargeId In Db.IdList(product.V("charges"))
-            Dim charge = Db.Find("charges", "charge_id", chargeId)
-            If charge Is Nothing Then Continue For
-            Db.Insert("savings_accounts_charges", "account_charge_id", New Row From {
-                {"account_id", rec("account_id")}, {"charge_id", chargeId}, {"transaction_date", Db.DateText(Db.AsDate(rec.V("created_on")))},
-                {"amount_or_rate", Db.AsNumber(charge.V("amount_or_rate"))}, {"is_active", "Y"}, {"created_on", Db.NowText()}})
-        Next
+        If old Is Nothing Then Products.CopyCharges("savings_products", "savings_accounts_charges", rec)
     End Sub
 
     Private Sub CheckStatus(req As ApiRequest, rec As Row, old As Row)

@@ -56,8 +56,7 @@ Module Shares
     End Function
 
     Private Function StatusId(name As String) As Integer
-        Dim s = Db.Rows("status_types").FirstOrDefault(Function(r) Db.Same(r.V("applies_to"), "SHARES") AndAlso Db.Same(r.V("status_type_name"), name))
-        Return If(s Is Nothing, 0, s.Int("status_type_id"))
+        Return Clients.StatusId("SHARES", name)
     End Function
 
     Private Sub CheckAccount(req As ApiRequest, rec As Row, old As Row)
@@ -67,17 +66,8 @@ Module Shares
         rec("status_type_id") = StatusId("APPROVED")
     End Sub
 
-    ''' <summary>A new account gets the charges its product lists.</summary>
     Private Sub CopyProductCharges(req As ApiRequest, rec As Row, old As Row)
-        If old IsNot Nothing Then Return
-        Dim product = Db.Find("shares_products", "product_id", rec.V("product_id"))
-        For Each chargeId In Db.IdList(product.V("charges"))
-            Dim charge = Db.Find("charges", "charge_id", chargeId)
-            If charge Is Nothing Then Continue For
-            Db.Insert("shares_accounts_charges", "account_charge_id", New Row From {
-                {"account_id", rec("account_id")}, {"charge_id", chargeId}, {"transaction_date", Db.DateText(Db.AsDate(rec.V("created_on")))},
-                {"amount_or_rate", Db.AsNumber(charge.V("amount_or_rate"))}, {"is_active", "Y"}, {"created_on", Db.NowText()}})
-        Next
+        If old Is Nothing Then Products.CopyCharges("shares_products", "shares_accounts_charges", rec)
     End Sub
 
     Private Sub CheckAccountCharge(req As ApiRequest, rec As Row, old As Row)
