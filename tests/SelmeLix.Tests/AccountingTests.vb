@@ -232,7 +232,7 @@ Public Class AccountingTests
                        .btnsave.PerformClick()
                    End With
                End Sub)
-        Ui.WaitUntil(Function() Not Ui.App.frmcreateoffice.Visible)
+        Ui.WaitClosed(Function() Ui.App.frmcreateoffice)
         ' The program keeps the office list 5 minutes (MemoryCache "offices"); let that time pass.
         Dim cache = Type.GetType("System.Runtime.Caching.MemoryCache, System.Runtime.Caching, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a").GetProperty("Default").GetValue(Nothing)
         cache.Remove("offices")
@@ -522,7 +522,7 @@ Public Class AccountingTests
                        .btnsave.PerformClick()
                    End With
                End Sub)
-        Ui.WaitUntil(Function() Not Ui.App.frmcreateclient.Visible)
+        Ui.WaitClosed(Function() Ui.App.frmcreateclient)
         Assert.Matches("^Success: The client # \d+ was created succesfully$", Ui.LastMessage())
         Return IdIn(Ui.LastMessage())
     End Function

@@ -104,7 +104,7 @@ Public Class ClientsTests
                        .btnsave.PerformClick()
                    End With
                End Sub)
-        Ui.WaitUntil(Function() Not Ui.App.frmapplycharge.Visible)
+        Ui.WaitClosed(Function() Ui.App.frmapplycharge)
     End Sub
 
     ''' <summary>MAKE PAYMENT → frmcreatetransaction → CASH, amount → SAVE (a refused one is cancelled).</summary>
@@ -121,7 +121,7 @@ Public Class ClientsTests
                        If .Visible Then .btncancel.PerformClick()
                    End With
                End Sub)
-        Ui.WaitUntil(Function() Not Ui.App.frmcreatetransaction.Visible)
+        Ui.WaitClosed(Function() Ui.App.frmcreatetransaction)
     End Sub
 
     ''' <summary>A client with one applied charge, its screen open on the charges list.</summary>
@@ -223,7 +223,7 @@ Public Class ClientsTests
         Dim last = Unique("CP")
         Dim msg = FillNewClient("INDIVIDUAL", "PETER", last, "")
         Assert.Matches("^Success: The client # \d+ was created succesfully$", msg)
-        Ui.WaitUntil(Function() Not Ui.App.frmcreateclient.Visible)
+        Ui.WaitClosed(Function() Ui.App.frmcreateclient)
         Dim id = Regex.Match(msg, "# (\d+)").Groups(1).Value
         Search(last)
         Assert.Equal({id & " | HEAD OFFICE | PETER  " & last & " | 0722333444 | ACTIVE"}, Ui.Read(Function() Rows(List.lstrecords)))

@@ -98,7 +98,7 @@ Public Class LoansTests
                        If .Visible Then .Close()
                    End With
                End Sub)
-        Ui.WaitUntil(Function() Not Ui.App.frmcreatetransaction.Visible AndAlso Not Ui.App.frmcreatetransaction.Modal AndAlso Ui.App.frmmain.Enabled)
+        Ui.WaitClosed(Function() Ui.App.frmcreatetransaction)
         Return Since(before)
     End Function
 
@@ -237,7 +237,7 @@ Public Class LoansTests
                        .btnsave.PerformClick()
                    End With
                End Sub)
-        Ui.WaitUntil(Function() Not Ui.App.frmapplycharge.Visible AndAlso Ui.App.frmmain.Enabled)
+        Ui.WaitClosed(Function() Ui.App.frmapplycharge)
         Assert.Equal(2, Ui.Read(Function() Ui.App.frmmain.usrctrlloanaccount.lstrecords.Items.Count))
         Assert.Equal(11640.0, Ui.Read(Function() Ui.App.frmmain.usrctrlloanaccount.DisbursalAmount))
 
@@ -288,7 +288,7 @@ Public Class LoansTests
                        .btnsave.PerformClick()
                    End With
                End Sub)
-        Ui.WaitUntil(Function() Not Ui.App.frmapplycharge.Visible AndAlso Ui.App.frmmain.Enabled)
+        Ui.WaitClosed(Function() Ui.App.frmapplycharge)
         Assert.Equal("KES 12,390.80 DISBURSED", Header())
         Assert.Equal("1|" & CStr(Date.Today.AddMonths(1)) & "|3,960.27|120.00|0.00|150.00|4,230.27|0.00|4,230.27", View(Function(c) c.btnschedule)(0))
         Dim before = Ui.Messages.Count

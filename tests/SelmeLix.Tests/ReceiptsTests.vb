@@ -62,7 +62,7 @@ Public Class ReceiptsTests
                        .btnsave.PerformClick()
                    End With
                End Sub)
-        Ui.WaitUntil(Function() Not Ui.App.frmcreateclient.Visible AndAlso Ui.App.frmmain.Enabled)
+        Ui.WaitClosed(Function() Ui.App.frmcreateclient)
         Dim clientId = CInt(Regex.Match(Ui.LastMessage(), "client # (\d+) was created").Groups(1).Value)
         Ui.Run(Sub()
                    With Ui.App.frmmain.usrctrlclientaccount
@@ -102,7 +102,7 @@ Public Class ReceiptsTests
                        .btnsave.PerformClick()
                    End With
                End Sub)
-        Ui.WaitUntil(Function() Not Ui.App.frmcreatetransaction.Visible AndAlso Not Ui.App.frmcreatetransaction.Modal)
+        Ui.WaitClosed(Function() Ui.App.frmcreatetransaction)
         Assert.Contains("Success: The transaction was created succesfully.", Ui.Messages)
         Return Ui.Read(Function() Ui.App.frmmain.usrctrlsavingsaccount.lstrecords.Items.Cast(Of ListViewItem)().
                            Single(Function(i) i.SubItems(3).Text.Contains(shown)).Text)

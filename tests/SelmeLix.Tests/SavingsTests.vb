@@ -87,7 +87,7 @@ Public Class SavingsTests
                        If .Visible Then .Close()
                    End With
                End Sub)
-        Ui.WaitUntil(Function() Not Ui.App.frmcreatetransaction.Visible)
+        Ui.WaitClosed(Function() Ui.App.frmcreatetransaction)
     End Sub
 
     Private Shared Function Balance() As String

@@ -51,19 +51,13 @@ Public Class SettingsTests
                End Sub)
     End Sub
 
-    ''' <summary>Waits until a modal form is closed and its loop has ended (under Mono the
-    ''' loop ends a little after the form hides; showing it again before that fails).</summary>
-    Private Shared Sub Closed(form As Func(Of Form))
-        Ui.WaitUntil(Function() Not form().Visible AndAlso Not form().Modal)
-    End Sub
-
     ''' <summary>Opens a modal create form with its ADD button, fills it and saves; returns the messages shown.</summary>
     Private Shared Function CreateWith(add As Func(Of Button), form As Func(Of Form), fill As Action) As List(Of String)
         Dim n = Ui.Messages.Count
         Ui.Post(Sub() add().PerformClick())
         Ui.WaitUntil(Function() form().Visible)
         Ui.Run(fill)
-        Closed(form)
+        Ui.WaitClosed(form)
         Return Ui.Messages.Skip(n).ToList()
     End Function
 
@@ -144,7 +138,7 @@ Public Class SettingsTests
                        If .Visible Then .btncancel.PerformClick()
                    End With
                End Sub)
-        Closed(Function() Ui.App.frmchangepassword)
+        Ui.WaitClosed(Function() Ui.App.frmchangepassword)
         Return String.Join(";", Ui.Messages.Skip(n))
     End Function
 

@@ -43,7 +43,7 @@ Public Class SharesTests
                        .btnsave.PerformClick()
                    End With
                End Sub)
-        Ui.WaitUntil(Function() Not Ui.App.frmcreateclient.Visible)
+        Ui.WaitClosed(Function() Ui.App.frmcreateclient)
         Return IdIn(Ui.LastMessage())
     End Function
 
@@ -94,7 +94,7 @@ Public Class SharesTests
                        If .Visible Then .Close()
                    End With
                End Sub)
-        Ui.WaitUntil(Function() Not Ui.App.frmcreatesharestransactions.Visible AndAlso Not Ui.App.frmcreatesharestransactions.Modal)
+        Ui.WaitClosed(Function() Ui.App.frmcreatesharestransactions)
     End Sub
 
     Private Shared Function Shares() As String
@@ -214,7 +214,7 @@ Public Class SharesTests
                        .btnsave.PerformClick()
                    End With
                End Sub)
-        Ui.WaitUntil(Function() Not Ui.App.frmcreatesharestransfer.Visible)
+        Ui.WaitClosed(Function() Ui.App.frmcreatesharestransfer)
         Assert.Equal("9", Shares())
         Assert.Contains(Rows(), Function(r) r(2) = " TRANSFER TO " & target AndAlso r(5) = "6.00")
         Open(target)

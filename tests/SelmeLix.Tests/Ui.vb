@@ -108,6 +108,12 @@ Friend Module Ui
         Loop
     End Sub
 
+    ''' <summary>Waits until a modal form is closed and its loop has ended: under Mono the loop ends a little
+    ''' after the form hides, and showing or disposing a dialog before that leaves frmmain disabled.</summary>
+    Public Sub WaitClosed(form As Func(Of Form))
+        WaitUntil(Function() Not form().Visible AndAlso Not form().Modal AndAlso App.frmmain.Enabled)
+    End Sub
+
     ''' <summary>The text of the last message box, "title: text".</summary>
     Public Function LastMessage() As String
         SyncLock Messages
