@@ -503,7 +503,7 @@ Public Class ClientAccountControl
     Private Sub mnureversetransaction_Click(sender As Object, e As EventArgs) Handles mnureversetransaction.Click
         Try
             ' A reversal is sent as an update on the selected row's Tag, with a body of only
-            ' {"client_id":n}. The list is then reloaded to show the result.
+            ' {"client_id":n}. The header figures and the list are then reloaded to show the result.
             If MsgBox("Are you sure that you want to reverse the transaction?", vbQuestion + vbYesNo, "Confirm") = MsgBoxResult.Yes Then
                 Dim objjsonrequest As New JSONRequest
                 objjsonrequest.ResourcePath = "clients_transactions"
@@ -517,6 +517,7 @@ Public Class ClientAccountControl
 
                 objjsonrequest.UpdateRecord(lstrecords.SelectedItems.Item(0).Tag, objjson)
                 MsgBox("The transaction was reversed.", vbInformation, objjsonrequest.HttpStatusCode & " Success")
+                LoadAccounts()
                 ShowTransactions()
 
             End If

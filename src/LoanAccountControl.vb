@@ -328,7 +328,7 @@ Public Class LoanAccountControl
                 myrequest.UpdateRecord(lstrecords.SelectedItems.Item(0).Tag, myjsondata)
 
                 MsgBox("The transaction was reversed.", vbInformation, myrequest.HttpStatusCode & " Success")
-                ShowTransactions()
+                ShowAccount()
             End If
 
         Catch ex As Exception

@@ -432,7 +432,7 @@ Public Class SavingsAccountControl
                 restransactions.UpdateRecord(lstrecords.SelectedItems(0).Tag, requestBody)
                 ' The title carries the HTTP status code, e.g. "200 Success".
                 MsgBox("The transaction was reversed.", MsgBoxStyle.Information, restransactions.HttpStatusCode & " Success")
-                ShowTransactions()
+                ShowAccount()
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")

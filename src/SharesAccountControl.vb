@@ -346,7 +346,7 @@ Public Class SharesAccountControl
                 ' 64 is the information icon.
                 MsgBox("The transaction was reversed.", 64, request.HttpStatusCode & " Success")
 
-                ShowTransactions()
+                Me.ShowAccount()
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")

@@ -393,6 +393,7 @@ Public Class ClientsTests
         Assert.Equal("200 Success: The transaction was reversed.", Ui.LastMessage())
         Dim shown = Ui.Read(Function() Rows(Account.lstrecords))
         Assert.EndsWith(" | REVERSED CASH PAYMENT  | 200.00 |  | 500.00", shown(2))
+        Assert.Equal("500.00", Ui.Read(Function() Account.lblaccountbalance.Text))
 
         SelectRow(Function() Account.lstrecords, 1)
         Dim paymentId = Ui.Read(Function() Account.lstrecords.Items(1).Text)

@@ -217,7 +217,6 @@ Public Class LoansTests
                      "Confirm: Are you sure that you want to reverse the transaction? / 200 Success: The transaction was reversed.", Since(before))
         Assert.Equal(5, rows.Count)
         Assert.Matches("^\d+\|.*\|REVERSED CASH PAYMENT .*\|\|5,000.00\|12,240.80$", rows(4))
-        Open(loan.Item2)
         Assert.Equal("KES 12,240.80 DISBURSED", Header())
     End Sub
 

@@ -214,6 +214,7 @@ Public Class SavingsTests
         Dim last = Rows().Last()
         Assert.StartsWith("REVERSED CASH DEPOSIT", last(2))
         Assert.Equal({"", "700.00", "0.00"}, last.Skip(3).ToArray())
+        Assert.Equal("KES 0.00", Balance())
         ' A second reversal of the same deposit is refused.
         SelectRow(0)
         Ui.Run(Sub() Account.mnureversetransaction.PerformClick())

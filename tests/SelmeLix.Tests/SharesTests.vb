@@ -232,6 +232,8 @@ Public Class SharesTests
         Assert.EndsWith("Success: The transaction was reversed.", Ui.LastMessage())
         Dim reversed = Rows().Single(Function(r) r(2).StartsWith("REVERSED CASH PURCHASE"))
         Assert.Equal({"", "12.00", "0.00"}, reversed.Skip(4).ToArray())
+        ' The header holds no shares again ("#,###" shows none as empty).
+        Assert.Equal("", Shares())
     End Sub
 
     <Fact>
