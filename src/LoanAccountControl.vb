@@ -364,10 +364,11 @@ Public Class LoanAccountControl
 
     Private Sub ScheduleToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ScheduleToolStripMenuItem.Click
         Try
-            ' This reloads the schedule from its first page. The report then holds just the rows on
-            ' that page.
-            usrctrlpagination.Page = 1
-            ShowSchedule()
+            ' The report holds every installment, loaded apart from the list on screen, which
+            ' stays on the page the user is viewing.
+            Dim schedule As New JSONRequest
+            schedule.ResourcePath = "loans_accounts_schedules"
+            schedule.GetRecords("&account_id=" & urlencode(ResourceId) & "&per_page=-1")
 
             Dim mydatatable As New DataTable("dtloanschedule")
             With mydatatable
@@ -383,27 +384,20 @@ Public Class LoanAccountControl
             End With
 
 
-            Dim i As Integer
-            For i = 0 To lstrecords.Items.Count - 1
+            For Each rec In schedule.JsonArray
                 Dim mydatarow As DataRow = mydatatable.NewRow
-                ' DataTable column lookup ignores case, so "installment_No" finds
-                ' "installment_no".
-                mydatarow("installment_No") = lstrecords.Items(i).Text
-                mydatarow("installment_Date") = Format(DateValue(lstrecords.Items(i).SubItems(1).Text), "dd/MMM/yyyy")
-                mydatarow("principal") = Format(CDbl(lstrecords.Items(i).SubItems(2).Text), "#,##0.00")
-                mydatarow("interest") = Format(CDbl(lstrecords.Items(i).SubItems(3).Text), "#,##0.00")
-                mydatarow("fees") = Format(CDbl(lstrecords.Items(i).SubItems(4).Text), "#,##0.00")
-                mydatarow("penalties") = Format(CDbl(lstrecords.Items(i).SubItems(5).Text), "#,##0.00")
-                mydatarow("total") = Format(CDbl(lstrecords.Items(i).SubItems(6).Text), "#,##0.00")
-                mydatarow("payments") = Format(CDbl(lstrecords.Items(i).SubItems(7).Text), "#,##0.00")
-
-                ' A "Cleared" balance prints as 0.00. Any other text that is not a number makes
-                ' CDbl throw, and the report is abandoned.
-                If lstrecords.Items(i).SubItems(8).Text = "Cleared" Then
-                    mydatarow("balance") = "0.00"
-                Else
-                    mydatarow("balance") = Format(CDbl(lstrecords.Items(i).SubItems(8).Text), "#,##0.00")
-                End If
+                ' The figures are worked out as the schedule list works them out.
+                Dim installment As Double = CDbl(rec("principal_original")) + CDbl(rec("interest_original")) + CDbl(rec("fee_derived")) + CDbl(rec("penalty_derived"))
+                Dim paid As Double = CDbl(rec("principal_paid")) + CDbl(rec("interest_paid")) + CDbl(rec("interest_waived")) + CDbl(rec("fee_paid")) + CDbl(rec("penalty_paid"))
+                mydatarow("installment_no") = rec("installment_no")
+                mydatarow("installment_date") = Format(CDate(rec("installment_date")), "dd/MMM/yyyy")
+                mydatarow("principal") = Format(CDbl(rec("principal_original")), "#,##0.00")
+                mydatarow("interest") = Format(CDbl(rec("interest_original")), "#,##0.00")
+                mydatarow("fees") = Format(CDbl(rec("fee_derived")), "#,##0.00")
+                mydatarow("penalties") = Format(CDbl(rec("penalty_derived")), "#,##0.00")
+                mydatarow("total") = Format(installment, "#,##0.00")
+                mydatarow("payments") = Format(paid, "#,##0.00")
+                mydatarow("balance") = Format(installment - paid, "#,##0.00")
                 mydatatable.Rows.Add(mydatarow)
                 Application.DoEvents()
             Next

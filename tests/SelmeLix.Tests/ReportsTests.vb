@@ -413,21 +413,26 @@ Public Class ReportsTests
     End Sub
 
     <Fact>
-    Public Sub LoanSchedulePrintsFromTheFirstPage()
+    Public Sub LoanSchedulePrintsEveryInstallment()
         Ui.SignIn()
         Dim id = Loan(24)
-        Ui.Run(Sub()
-                   With Ui.App.frmmain.usrctrlloanaccount
-                       .ResourceId = id
-                       .ShowAccount()
-                       .BringToFront()
-                       .usrctrlpagination.Page = 2
-                       .ScheduleToolStripMenuItem.PerformClick()
-                   End With
-               End Sub)
+        ' SCHEDULE, next page, then ⋮ → Print → Schedule; the list keeps the page it was on.
+        Dim shown = Ui.Read(Function()
+                                With Ui.App.frmmain.usrctrlloanaccount
+                                    .ResourceId = id
+                                    .ShowAccount()
+                                    .BringToFront()
+                                    .btnschedule.PerformClick()
+                                    .usrctrlpagination.btnnext.PerformClick()
+                                    .ScheduleToolStripMenuItem.PerformClick()
+                                    Return .lstrecords.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToList()
+                                End With
+                            End Function)
         Assert.Equal("Loan Schedule", Title())
         Dim schedule = Rows("dtloanschedule")
-        Assert.Equal(Enumerable.Range(1, 20).Select(Function(n) CStr(n)), schedule.Select(Function(r) r("installment_no")))
+        Assert.Equal(Enumerable.Range(1, 24).Select(Function(n) CStr(n)), schedule.Select(Function(r) r("installment_no")))
         Assert.Equal("05/Feb/2024", schedule(0)("installment_date"))
+        Assert.Equal(1500.0, schedule.Sum(Function(r) CDbl(r("payments"))))
+        Assert.Equal({"21", "22", "23", "24"}, shown)
     End Sub
 End Class
