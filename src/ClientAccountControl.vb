@@ -423,6 +423,7 @@ Public Class ClientAccountControl
                 .ResourceId = ResourceId
                 ' "P" marks the transaction as a payment.
                 .TransType = "P" 'Payment
+                .ClientName = lblclientname.Text
                 .ShowDialog(frmmain)
             End With
         Catch ex As Exception

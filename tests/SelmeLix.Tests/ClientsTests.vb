@@ -108,7 +108,7 @@ Public Class ClientsTests
     End Sub
 
     ''' <summary>MAKE PAYMENT → frmcreatetransaction → CASH, amount → SAVE (a refused one is cancelled).</summary>
-    Private Shared Sub Pay(amount As String)
+    Friend Shared Sub Pay(amount As String)
         Ui.Post(Sub() Account.btnpayments.PerformClick())
         Ui.WaitUntil(Function() Ui.App.frmcreatetransaction.Visible)
         Ui.Run(Sub()
@@ -121,11 +121,11 @@ Public Class ClientsTests
                        If .Visible Then .btncancel.PerformClick()
                    End With
                End Sub)
-        Ui.WaitUntil(Function() Not Ui.App.frmcreatetransaction.Visible)
+        Ui.WaitUntil(Function() Not Ui.App.frmcreatetransaction.Visible AndAlso Not Ui.App.frmcreatetransaction.Modal)
     End Sub
 
     ''' <summary>A client with one applied charge, its screen open on the charges list.</summary>
-    Private Shared Function ClientWithCharge(amount As String, Optional name As String = "") As Integer
+    Friend Shared Function ClientWithCharge(amount As String, Optional name As String = "") As Integer
         Dim id = NewClient(If(name = "", Unique("CH"), name))
         Open(id)
         ApplyCharge(amount)

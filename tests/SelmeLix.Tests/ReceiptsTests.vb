@@ -172,6 +172,25 @@ Public Class ReceiptsTests
     End Sub
 
     <Fact>
+    Public Sub ClientPaymentReceiptNamesThatClient()
+        Dim name = "PAY" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
+        Dim amount = 100 + New Random().Next(1, 399) + 0.5
+        Dim since = Now.AddSeconds(-1)
+        Try
+            PrinterSettings(Queue, "YES", "1")
+            NewAccount()
+            Deposit(1000)
+            ClientsTests.ClientWithCharge("500", name)
+            ClientsTests.Pay(amount.ToString())
+        Finally
+            PrinterSettings(Queue, "NO", "0")
+        End Try
+        Dim receipt = Assert.Single(Printed(since, "AMOUNT : " & amount.ToString("#,##0.00"), 1, 60))
+        Assert.Contains("CLIENT PAYMENT", receipt)
+        Assert.Contains("CLIENT NAME : JANE " & name & " ", receipt)
+    End Sub
+
+    <Fact>
     Public Sub NothingPrintsWithReceiptsOff()
         Dim account = NewAccount()
         Dim amount = 1000 + New Random().Next(1, 8999) + 0.75
