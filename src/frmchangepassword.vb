@@ -58,6 +58,11 @@ Public Class frmchangepassword
         Me.Close()
     End Sub
 
+    ' A closed dialog is only hidden, so the form is disposed once closed and opens empty again.
+    Private Sub frmchangepassword_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Me.Dispose()
+    End Sub
+
     Private Sub lblformtitlebar_MouseMove(sender As Object, e As MouseEventArgs) Handles lblformtitlebar.MouseMove
         If (e.Button = MouseButtons.Left) Then
             ' E.g. pos (100,100), mouse (110,105): the form moves 10 right, 5 down.

@@ -171,6 +171,21 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub ChangePasswordOpensEmpty()
+        Ui.SignIn()
+        ' Once refused and closed with CANCEL, once changed (to the same password).
+        For Each old In {"not-my-password", Ui.Password}
+            ChangePassword(old, Ui.Password)
+            Ui.Post(Sub() Invoke(Ui.App.frmmain, "lblwelcome_DoubleClick", EventArgs.Empty))
+            Ui.WaitUntil(Function() Ui.App.frmchangepassword.Visible)
+            Dim typed = Ui.Read(Function() Ui.App.frmchangepassword.txtoldpassword.Text & Ui.App.frmchangepassword.txtnewpassword.Text & Ui.App.frmchangepassword.txtconfirmnewpassword.Text)
+            Ui.Run(Sub() Ui.App.frmchangepassword.btncancel.PerformClick())
+            Closed(Function() Ui.App.frmchangepassword)
+            Assert.Equal("", typed)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub OpenSettings()
         Ui.SignIn()
         Ui.Run(Sub() Ui.App.frmmain.btnsettings.PerformClick())
