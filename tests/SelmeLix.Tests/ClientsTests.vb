@@ -108,7 +108,7 @@ Public Class ClientsTests
     End Sub
 
     ''' <summary>MAKE PAYMENT → frmcreatetransaction → CASH, amount → SAVE (a refused one is cancelled).</summary>
-    Private Shared Sub Pay(amount As String)
+    Friend Shared Sub Pay(amount As String)
         Ui.Post(Sub() Account.btnpayments.PerformClick())
         Ui.WaitUntil(Function() Ui.App.frmcreatetransaction.Visible)
         Ui.Run(Sub()
@@ -125,7 +125,7 @@ Public Class ClientsTests
     End Sub
 
     ''' <summary>A client with one applied charge, its screen open on the charges list.</summary>
-    Private Shared Function ClientWithCharge(amount As String, Optional name As String = "") As Integer
+    Friend Shared Function ClientWithCharge(amount As String, Optional name As String = "") As Integer
         Dim id = NewClient(If(name = "", Unique("CH"), name))
         Open(id)
         ApplyCharge(amount)
@@ -393,6 +393,7 @@ Public Class ClientsTests
         Assert.Equal("200 Success: The transaction was reversed.", Ui.LastMessage())
         Dim shown = Ui.Read(Function() Rows(Account.lstrecords))
         Assert.EndsWith(" | REVERSED CASH PAYMENT  | 200.00 |  | 500.00", shown(2))
+        Assert.Equal("500.00", Ui.Read(Function() Account.lblaccountbalance.Text))
 
         SelectRow(Function() Account.lstrecords, 1)
         Dim paymentId = Ui.Read(Function() Account.lstrecords.Items(1).Text)
