@@ -82,11 +82,11 @@ Public Class frmaccountstatus
     End Sub
 
     Private Sub btnclose_Click(sender As Object, e As EventArgs) Handles btnclose.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btncancel_Click(sender As Object, e As EventArgs) Handles btncancel.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub frmaccountstatus_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing

@@ -363,6 +363,17 @@ Public Class SavingsTests
     End Sub
 
     <Fact>
+    Public Sub CancelOrCloseTheStatusDialogAndADepositOpensNext()
+        NewAccount(Client())
+        For Each button In {Function(f As frmaccountstatus) f.btncancel, Function(f As frmaccountstatus) f.btnclose}
+            Dialog(Sub() Invoke(Account, "lblaccountstatus_Click", EventArgs.Empty), Function() Ui.App.frmaccountstatus,
+                   Sub(f) button(CType(f, frmaccountstatus)).PerformClick())
+            Transact(Function(a) a.btndeposit, 100)
+            Assert.Equal("Success: The transaction was created succesfully.", Ui.LastMessage())
+        Next
+    End Sub
+
+    <Fact>
     Public Sub CloseAnAccountFromTheMoreMenuAndNothingMoreIsPaidIn()
         Dim id = NewAccount(Client())
         Dialog(Sub() Account.ToolStripMenuItem2.PerformClick(), Function() Ui.App.frmaccountstatus,
