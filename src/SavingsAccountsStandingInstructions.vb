@@ -79,7 +79,7 @@ Public Class SavingsAccountsStandingInstructions
                 ' The id is taken from the response, not from the ResourceId argument.
                 .ResourceId = JSONRequest1.JsonObj("standing_instructions_id")
                 ' Load Resource
-                .txtdate.Text = JSONRequest1.JsonObj("created_on")
+                .txtdate.Value = CDate(JSONRequest1.JsonObj("created_on"))
 
                 .txtcreditaccountid.Text = JSONRequest1.JsonObj("credit_account_id")
                 .cbocreditaccounttype.Text = JSONRequest1.JsonObj("credit_account_type")
@@ -91,8 +91,8 @@ Public Class SavingsAccountsStandingInstructions
                 ' This sets SelectedValue rather than Text, so the value must match the combo's
                 ' value member. A value with no match leaves nothing selected.
                 .cbodayoftheweek.SelectedValue = JSONRequest1.JsonObj("day_of_the_week")
-                .txtstartdate.Text = JSONRequest1.JsonObj("start_date")
-                .txtenddate.Text = JSONRequest1.JsonObj("end_date")
+                .txtstartdate.Value = CDate(JSONRequest1.JsonObj("start_date"))
+                .txtenddate.Value = CDate(JSONRequest1.JsonObj("end_date"))
                 ' The amount goes through CDbl before becoming text, so "100.50" shows as "100.5".
                 .txtamountorshares.Text = CDbl(JSONRequest1.JsonObj("amount_or_shares"))
 

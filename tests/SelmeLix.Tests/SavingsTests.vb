@@ -341,7 +341,7 @@ Public Class SavingsTests
     End Sub
 
     <Fact>
-    Public Sub CreateAndListAStandingInstruction()
+    Public Sub CreateListAndEditAStandingInstruction()
         Dim target = NewAccount(Client())
         NewAccount(Client())
         Ui.Run(Sub()
@@ -360,6 +360,19 @@ Public Class SavingsTests
                End Sub)
         Assert.Equal("Success: The record was created succesfully", Ui.LastMessage())
         Assert.Equal({Date.Today.ToString("yyyy-MM-dd"), target.ToString(), "SAVINGS", "500", "Y"}, Rows().Single())
+
+        ' Edit opens it filled; saving keeps the dates and changes the amount.
+        SelectRow(0)
+        Ui.Run(Sub()
+                   Account.mnueditstandinginstruction.PerformClick()
+                   With Ui.App.frmcreatestandinginstructions
+                       Assert.Equal({Date.Today.AddYears(1), target.ToString(), "500"}, { .txtenddate.Value.Date, .txtcreditaccountid.Text, .txtamountorshares.Text})
+                       .txtamountorshares.Text = "750"
+                       .btnsave.PerformClick()
+                   End With
+               End Sub)
+        Assert.Equal("Success: The record was updated succesfully.", Ui.LastMessage())
+        Assert.Equal({Date.Today.ToString("yyyy-MM-dd"), target.ToString(), "SAVINGS", "750", "Y"}, Rows().Single())
     End Sub
 
     <Fact>
