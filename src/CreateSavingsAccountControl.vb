@@ -43,6 +43,7 @@ Public Class CreateSavingsAccountControl
         txtinterestcompoundingperiod.Text = ""
         txtmininterestearmingbalance.Text = ""
         txtinterestpostingperiod.Text = ""
+        txtinterestcalculationmethod.Text = ""
         txtdormancyperiod.Text = ""
         txtcurrency.Text = ""
         lstcharges.Items.Clear()
@@ -125,6 +126,7 @@ Public Class CreateSavingsAccountControl
                 txtinterestcompoundingperiod.Text = .Item("interest_compounding_period")
                 txtmininterestearmingbalance.Text = .Item("currency_code") & " " & Format(Math.Round(CDbl(.Item("min_interest_earning_balance")), 2), "#,##0.00")
                 txtinterestpostingperiod.Text = .Item("interest_posting_period")
+                txtinterestcalculationmethod.Text = .Item("interest_calculation_method")
                 txtdormancyperiod.Text = .Item("dormancy_period") & " DAYS"
                 txtcurrency.Text = .Item("currency_code")
 

@@ -151,12 +151,14 @@ Public Class SavingsTests
 
     <Fact>
     Public Sub CreateSavingsAccountShowsProductTermsAndCopiesItsCharges()
-        Dim preview As String() = Nothing, minimum As String = Nothing
+        Dim preview As String() = Nothing, minimum As String = Nothing, method As String = Nothing
         NewAccount(Client(), check:=Sub(c)
                                         minimum = c.txtminoperatingbalance.Text
+                                        method = c.txtinterestcalculationmethod.Text
                                         preview = c.lstcharges.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text).ToArray()
                                     End Sub)
         Assert.Equal("KES 500.00", minimum)
+        Assert.Equal("MINIMUM BALANCE", method)
         Assert.Equal({"FEE", "WITHDRAWAL FEE", "ONE TIME", "WITHDRAWAL", "KES 50.00"}, preview)
         Ui.Run(Sub() Account.btncharges.PerformClick())
         Assert.Equal({"WITHDRAWAL FEE", "FEE", "WITHDRAWAL", "KES 50.00", "Y"}, Rows().Single().Skip(1).ToArray())
