@@ -130,7 +130,11 @@ Public Class frmcreatetransfer
                 Dim SavingsAccounts = New SavingsAccounts
                 SavingsAccounts.GetRecord(CDbl(txttransferaccountid.Text))
                 With SavingsAccounts.SavingsAccountData
-                    txtclientname.Text = .Item("first_name") & " " & .Item("middle_name") & " " & .Item("last_name")
+                    If .Item("client_type_id") = "1" Then
+                        txtclientname.Text = .Item("first_name") & " " & .Item("middle_name") & " " & .Item("last_name")
+                    Else
+                        txtclientname.Text = .Item("business_name")
+                    End If
                 End With
             End If
         Catch ex As Exception

@@ -26,14 +26,14 @@ Public Class SavingsTests
 
     ''' <summary>A new client, stored with the program's own request class and the fields
     ''' frmcreateclient sends (under Mono, frmcreateclient disposing itself inside ShowDialog leaves
-    ''' frmmain disabled, so the dialog is not used here).</summary>
-    Private Shared Function Client() As Integer
+    ''' frmmain disabled, so the dialog is not used here); a business named lastName when business is True.</summary>
+    Private Shared Function Client(Optional business As Boolean = False) As Integer
         Ui.SignIn()
         lastName = "SAV" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
         Return Ui.Read(Function()
                            Dim r As New JSONRequest With {.ResourcePath = "clients"}
-                           r.CreateRecord("{""office_id"":1,""created_on"":""" & Date.Now.ToString("yyyy-MM-dd HH:mm:ss") & """,""client_type_id"":1,""classification_type_id"":1," &
-                                          """first_name"":""MARY"",""middle_name"":"""",""last_name"":""" & lastName & """,""business_name"":"""",""dob"":""1990-01-01""," &
+                           r.CreateRecord("{""office_id"":1,""created_on"":""" & Date.Now.ToString("yyyy-MM-dd HH:mm:ss") & """,""client_type_id"":" & If(business, 2, 1) & ",""classification_type_id"":1," &
+                                          """first_name"":""" & If(business, "", "MARY") & """,""middle_name"":"""",""last_name"":""" & If(business, "", lastName) & """,""business_name"":""" & If(business, lastName, "") & """,""dob"":""1990-01-01""," &
                                           """national_id_no"":""4321"",""gender"":""F"",""address_line_1"":""BOX 2"",""address_line_2"":"""",""state"":""NAIROBI""," &
                                           """city"":""NAIROBI"",""zip"":"""",""telephone"":""0711000000"",""residence"":""KILIMANI"",""email_address"":"""",""country_id"":1}")
                            Return CInt(r.JsonObj("client_id"))
@@ -184,8 +184,9 @@ Public Class SavingsTests
     End Sub
 
     <Fact>
-    Public Sub TransferToAnotherAccount()
-        Dim target = NewAccount(Client())
+    Public Sub TransferToABusinessAccount()
+        Dim target = NewAccount(Client(business:=True))
+        Dim business = lastName, shown As String = Nothing
         Dim source = NewAccount(Client())
         Transact(Function(a) a.btndeposit, 5000)
         Dialog(Sub() Account.btntransfer.PerformClick(), Function() Ui.App.frmcreatetransfer,
@@ -194,10 +195,12 @@ Public Class SavingsTests
                        .txtdate.Value = Date.Today
                        .txttransferaccountid.Text = target.ToString()
                        Invoke(f, "txttransferaccountid_LostFocus", EventArgs.Empty)
+                       shown = .txtclientname.Text
                        .txtamount.Text = "2000"
                        .btnsave.PerformClick()
                    End With
                End Sub)
+        Assert.Equal(business, shown)
         Assert.Equal("Success: The transaction was created succesfully.", Ui.LastMessage())
         Assert.Equal("KES 3,000.00", Balance())
         Assert.StartsWith("TRANSFER TO " & target, Rows().Last()(2))
