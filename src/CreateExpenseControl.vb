@@ -197,7 +197,7 @@ Public Class CreateExpenseControl
 
                 'POPULATE EXPENSE ITEMS
                 For i As Integer = 0 To dtgrdexpenseitems.Rows.Count - 1
-                    If dtgrdexpenseitems.Rows(i).Cells(0).Value = 0 Then
+                    If GlAccounts.AccountId(dtgrdexpenseitems.Rows(i).Cells(0)) = 0 Then
                         MsgBox("Please select a general ledger account for row " & i + 1, vbCritical, "Validation")
                         dtgrdexpenseitems.AllowUserToAddRows = True
                         Exit Sub
@@ -216,7 +216,7 @@ Public Class CreateExpenseControl
                     Else
                         Dim item As New ExpenseItems
                         Dim cbo_id As DataGridViewComboBoxCell = CType(dtgrdexpenseitems.Rows(i).Cells(0), DataGridViewComboBoxCell)
-                        item.gl_account_id = cbo_id.Value
+                        item.gl_account_id = GlAccounts.AccountId(cbo_id)
                         item.description = dtgrdexpenseitems.Rows(i).Cells(1).Value
                         item.quantity = dtgrdexpenseitems.Rows(i).Cells(2).Value
                         item.unit_price = dtgrdexpenseitems.Rows(i).Cells(3).Value

@@ -102,7 +102,7 @@ Public Class CreateJournalEntryControl
             For Each row As DataGridViewRow In dtgrdexpenseitems.Rows
                 Dim objJournalEntryItem As New JournalEntryItemsData
                 Dim accountscell As DataGridViewComboBoxCell = row.Cells(0)
-                objJournalEntryItem.gl_account_id = accountscell.Value
+                objJournalEntryItem.gl_account_id = GlAccounts.AccountId(accountscell)
                 objJournalEntryItem.description = row.Cells(1).Value
 
                 Dim amount As Double = 0

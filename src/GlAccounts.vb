@@ -147,15 +147,30 @@ Public Class GlAccounts
 
 
             Next
-            cbox.DisplayMember = "Key"
-            cbox.ValueMember = "Value"
-            cbox.DataSource = New BindingSource(items, Nothing)
+            ' Under Mono a bound column's editor always starts on the first item and a cell keeps the
+            ' picked text, so the column lists the texts and keeps the text-to-id map in its Tag.
+            cbox.Items.AddRange(items.Keys.ToArray())
+            cbox.Tag = items
 
 
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' A cell of the grid combo above holds the account's text. AccountId maps it to the account id
+    ''' (0 when none is picked); AccountText maps an id back.
+    ''' </summary>
+    Public Shared Function AccountId(cell As DataGridViewCell) As Integer
+        Dim id As Integer
+        CType(cell.OwningColumn.Tag, Dictionary(Of String, Integer)).TryGetValue(If(cell.Value, ""), id)
+        Return id
+    End Function
+
+    Public Shared Function AccountText(cell As DataGridViewCell, id As Integer) As String
+        Return CType(cell.OwningColumn.Tag, Dictionary(Of String, Integer)).FirstOrDefault(Function(i) i.Value = id).Key
+    End Function
 
     Public Sub EditRecord(ByVal ResourceId As Double)
         Try

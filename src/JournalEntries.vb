@@ -81,7 +81,7 @@ Public Class JournalEntries
                     ' Rows(Count) is the row just added only if the grid holds no rows when the
                     ' loop starts.
                     .dtgrdexpenseitems.Rows.Add()
-                    .dtgrdexpenseitems.Rows(Count).Cells(0).Value = childrec("gl_account_id")
+                    .dtgrdexpenseitems.Rows(Count).Cells(0).Value = GlAccounts.AccountText(.dtgrdexpenseitems.Rows(Count).Cells(0), childrec("gl_account_id"))
                     .dtgrdexpenseitems.Rows(Count).Cells(1).Value = childrec("description")
                     ' If both amounts are above zero, the credit check runs second and wins,
                     ' blanking the debit cell. If both are zero, neither cell is set.
@@ -95,6 +95,8 @@ Public Class JournalEntries
                     End If
                     Count = Count + 1
                 Next
+                ' Under Mono the current cell's editor (EditOnEnter) was opened before the fill and would write its old text back.
+                .dtgrdexpenseitems.CancelEdit()
                 ' Runs once, after every line item is in the grid.
                 .CalculateTotal()
             End With

@@ -140,12 +140,14 @@ Public Class Expenses
                 .dtgrdexpenseitems.Rows.Clear()
                 For Each obj In oRec.JsonObj("expenses_items")
                     .dtgrdexpenseitems.Rows.Add()
-                    .dtgrdexpenseitems.Rows(r).Cells(0).Value = obj("gl_account_id")
+                    .dtgrdexpenseitems.Rows(r).Cells(0).Value = GlAccounts.AccountText(.dtgrdexpenseitems.Rows(r).Cells(0), obj("gl_account_id"))
                     .dtgrdexpenseitems.Rows(r).Cells(1).Value = obj("description")
                     .dtgrdexpenseitems.Rows(r).Cells(2).Value = Format(CDbl(obj("quantity")), "#,##0.00")
                     .dtgrdexpenseitems.Rows(r).Cells(3).Value = Format(CDbl(obj("unit_price")), "#,##0.00")
                     r += 1
                 Next
+                ' Under Mono the current cell's editor (EditOnEnter) was opened before the fill and would write its old text back.
+                .dtgrdexpenseitems.CancelEdit()
 
                 ' If a bill has several payments, the fields show the last one.
                 For Each obj In oRec.JsonObj("expenses_payments")
