@@ -155,11 +155,11 @@ Public Class CreateJournalEntryControl
             ' The event also fires while LoadDefaults is rebuilding the columns. The four-column
             ' check skips those calls, and RowIndex -1 is the header row.
             If dtgrdexpenseitems.ColumnCount = 4 And e.RowIndex > -1 Then
-                If e.ColumnIndex = 2 Then
+                If e.ColumnIndex = 2 And CStr(dtgrdexpenseitems.Rows(e.RowIndex).Cells(2).Value) <> "" Then
                     dtgrdexpenseitems.Rows(e.RowIndex).Cells(3).Value = ""
                 End If
 
-                If e.ColumnIndex = 3 Then
+                If e.ColumnIndex = 3 And CStr(dtgrdexpenseitems.Rows(e.RowIndex).Cells(3).Value) <> "" Then
                     dtgrdexpenseitems.Rows(e.RowIndex).Cells(2).Value = ""
                 End If
 
