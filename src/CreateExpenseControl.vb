@@ -258,10 +258,12 @@ Public Class CreateExpenseControl
                 'FINALLY
                 frmmain.usrctrlexpenses.BringToFront()
                 frmmain.usrctrlexpenses.GetRecords()
+                dtgrdexpenseitems.AllowUserToAddRows = True
             End If
         Catch ex As Exception
-            ' Re-enables saving after any failure, so the user can retry.
+            ' Re-enables saving and the new-entry row after any failure, so the user can retry.
             btnsave.Enabled = True
+            dtgrdexpenseitems.AllowUserToAddRows = True
             MsgBox(ex.Message, vbCritical, "Error")
         End Try
     End Sub

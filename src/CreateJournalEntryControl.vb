@@ -146,6 +146,7 @@ Public Class CreateJournalEntryControl
             dtgrdexpenseitems.AllowUserToAddRows = True
         Catch ex As Exception
             btnsave.Enabled = True
+            dtgrdexpenseitems.AllowUserToAddRows = True
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
