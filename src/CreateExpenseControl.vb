@@ -277,6 +277,7 @@ Public Class CreateExpenseControl
         ' RowIndex comes from the last right-click.
         If Not dtgrdexpenseitems.Rows(RowIndex).IsNewRow And dtgrdexpenseitems.Rows.Count > 1 Then
             dtgrdexpenseitems.Rows.RemoveAt(RowIndex)
+            CalculateTotal()
         End If
     End Sub
 

@@ -3,6 +3,10 @@ Imports SelmeLix.CLS
 
 Public Class CreateJournalEntryControl
     Public ResourceId As Integer
+    ''' <summary>
+    ''' Row chosen by the last right-click, used by mnudeleterow_Click.
+    ''' </summary>
+    Private RowIndex As Integer = 0
 
     Public Sub LoadDefaults()           'used to refresh the control to default values
         Try
@@ -177,6 +181,24 @@ Public Class CreateJournalEntryControl
             ' every dirty change raises CellValueChanged at once, so totals follow each keystroke
             ' or selection.
             dtgrdexpenseitems.CommitEdit(DataGridViewDataErrorContexts.Commit)
+        End If
+    End Sub
+
+    Private Sub mnudeleterow_Click(sender As Object, e As EventArgs) Handles mnudeleterow.Click
+        ' As on the expense form: the new row and the last remaining row are kept.
+        If Not dtgrdexpenseitems.Rows(RowIndex).IsNewRow And dtgrdexpenseitems.Rows.Count > 1 Then
+            dtgrdexpenseitems.Rows.RemoveAt(RowIndex)
+            CalculateTotal()
+        End If
+    End Sub
+
+    Private Sub dtgrdexpenseitems_CellMouseUp(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dtgrdexpenseitems.CellMouseUp
+        ' A right-click selects the row, records it for mnudeleterow and shows the menu at the cursor.
+        If e.Button = MouseButtons.Right AndAlso e.RowIndex >= 0 Then
+            dtgrdexpenseitems.Rows(e.RowIndex).Selected = True
+            RowIndex = e.RowIndex
+            dtgrdexpenseitems.CurrentCell = dtgrdexpenseitems.Rows(e.RowIndex).Cells(1)
+            ItemsContextMenu.Show(Cursor.Position)
         End If
     End Sub
 
