@@ -192,7 +192,7 @@ Public Class usrctrlaccounting
             End If
 
             ' office ("ALL OFFICES" is 0)
-            If cbooffices.SelectedValue <> 0 Then strFilter = strFilter & "&office_id=" & urlencode(cbooffices.SelectedValue)
+            If cbooffices.SelectedValue <> 0 Then strFilter = strFilter & "&office_id=" & urlencode(CStr(cbooffices.SelectedValue))
 
             ' page
             strFilter = strFilter & "&page=" & urlencode(usrctrlpagination.Page)

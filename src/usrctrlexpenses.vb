@@ -115,7 +115,7 @@ Public Class usrctrlexpenses
             ' Each criterion starts with "&". The search term is added only when the box is
             ' non-empty, but the page is always sent.
             If txtsearch.Text <> "" Then strcriterias &= "&search=" + urlencode(txtsearch.Text)
-            If cbovendortypes.SelectedValue <> 0 Then strcriterias &= "&vendor_type_id=" + urlencode(cbovendortypes.SelectedValue)
+            If cbovendortypes.SelectedValue <> 0 Then strcriterias &= "&vendor_type_id=" + urlencode(CStr(cbovendortypes.SelectedValue))
             'add page
             strcriterias &= "&page=" + urlencode(Me.PaginationControl.Page)
             'CALL LISTVIEW
