@@ -30,6 +30,27 @@ Public Class AccountingTests
         Return list.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))).ToList()
     End Function
 
+    ''' <summary>Accounts as the grids' ACCOUNT combo shows them.</summary>
+    Private Const Cash As String = "ASSET     - CASH AT HAND", Bank As String = "ASSET     - BANK ACCOUNT",
+        Income As String = "INCOME    - OTHER INCOME", Rent As String = "EXPENSE   - OFFICE RENT"
+
+    ''' <summary>Goes across a grid row's cells as a user does, picking the account in the combo cell
+    ''' and typing in the others; Nothing passes a cell unchanged.</summary>
+    Private Shared Sub TypeRow(grid As DataGridView, row As Integer, ParamArray texts As String())
+        For c = 0 To texts.Length - 1
+            grid.CurrentCell = grid.Rows(row).Cells(c)
+            grid.BeginEdit(True)
+            If texts(c) IsNot Nothing Then grid.EditingControl.Text = texts(c)
+        Next
+        grid.EndEdit()
+    End Sub
+
+    ''' <summary>Right-clicks a row of a form's item grid, then clicks "Delete row".</summary>
+    Private Shared Sub DeleteRow(form As Object, row As Integer, item As ToolStripMenuItem)
+        Handler(form, "dtgrdexpenseitems_CellMouseUp", New DataGridViewCellMouseEventArgs(1, row, 5, 5, New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)))
+        item.PerformClick()
+    End Sub
+
     ''' <summary>Selects the first row of a list, then clicks a context-menu item.</summary>
     Private Shared Sub OnFirstRow(list As ListView, item As ToolStripMenuItem)
         list.Focus()
@@ -137,8 +158,9 @@ Public Class AccountingTests
                        End Function)
     End Function
 
-    ''' <summary>Journal → ADD: lines of (account id, debit, credit) with one description; returns the message.</summary>
-    Private Shared Function NewJournal(description As String, lines As Double(,), Optional office As String = "HEAD OFFICE") As String
+    ''' <summary>Journal → ADD: lines of (account, debit, credit) with one description, picked and typed in
+    ''' the entry row; returns the message.</summary>
+    Private Shared Function NewJournal(description As String, lines As String(,), Optional office As String = "HEAD OFFICE") As String
         Dim before = Ui.Messages.Count
         Ui.Run(Sub()
                    Ui.App.frmmain.btnaccounting.PerformClick()
@@ -148,12 +170,7 @@ Public Class AccountingTests
                        .cbocurrencies.Text = "KES"
                        .txtdate.Value = Date.Today
                        For n = 0 To lines.GetLength(0) - 1
-                           Dim row = .dtgrdexpenseitems.Rows(.dtgrdexpenseitems.Rows.Add())
-                           row.Cells(0).Value = CInt(lines(n, 0))
-                           row.Cells(1).Value = description
-                           row.Cells(3).Value = ""
-                           If lines(n, 1) > 0 Then row.Cells(2).Value = CStr(lines(n, 1)) Else row.Cells(3).Value = CStr(lines(n, 2))
-                           .dtgrdexpenseitems.CurrentCell = row.Cells(1)
+                           TypeRow(.dtgrdexpenseitems, .dtgrdexpenseitems.Rows.Count - 1, lines(n, 0), description, lines(n, 1), lines(n, 2))
                        Next
                        .btnsave.PerformClick()
                    End With
@@ -165,7 +182,7 @@ Public Class AccountingTests
     Public Sub CreateJournalEntryListsOneRowPerLine()
         Ui.SignIn()
         Dim description = Unique("JE ")
-        Dim message = NewJournal(description, {{1, 150, 0}, {12, 0, 150}})
+        Dim message = NewJournal(description, {{Cash, "150", Nothing}, {Income, Nothing, "150"}})
         Assert.Matches("^Success: The journal entry # \d+ was created succesfully$", message)
         Dim id = IdIn(message)
         Assert.Equal({Today & "|" & id & "|CASH AT HAND|150.00|0.00", Today & "|" & id & "|OTHER INCOME|0.00|150.00"}, Journal(description))
@@ -175,9 +192,9 @@ Public Class AccountingTests
     Public Sub UnbalancedJournalEntryIsRefused()
         Ui.SignIn()
         Dim description = Unique("JE ")
-        Assert.Equal("Validation: The sum of debits must be equal to the sum  of credits", NewJournal(description, {{1, 100, 0}, {12, 0, 90}}))
+        Assert.Equal("Validation: The sum of debits must be equal to the sum  of credits", NewJournal(description, {{Cash, "100", Nothing}, {Income, Nothing, "90"}}))
         ' Balanced totals but a line without an account: the server refuses it.
-        Assert.Equal("Error: Please select a GL account for line 2.", NewJournal(description, {{1, 100, 0}, {0, 0, 100}}))
+        Assert.Equal("Error: Please select a GL account for line 2.", NewJournal(description, {{Cash, "100", Nothing}, {Nothing, Nothing, "100"}}))
         Assert.Empty(Journal(description))
     End Sub
 
@@ -185,27 +202,49 @@ Public Class AccountingTests
     Public Sub EditJournalEntry()
         Ui.SignIn()
         Dim description = Unique("JE ")
-        Dim id = IdIn(NewJournal(description, {{7, 80, 0}, {12, 0, 80}}))
+        Dim id = IdIn(NewJournal(description, {{Bank, "80", Nothing}, {Income, Nothing, "80"}}))
         Journal(description)
         Ui.Run(Sub()
                    OnFirstRow(Ui.App.frmmain.usrctrlaccounting.lstrecords, Ui.App.frmmain.usrctrlaccounting.mnueditrecord)
                    With Ui.App.frmmain.usrctrlcreatejournalentries
                        Assert.Equal("&UPDATE", .btnsave.Text)
                        Assert.Equal("80.00", .txtdebits.Text)
-                       .dtgrdexpenseitems.Rows(0).Cells(2).Value = "95.5"
-                       .dtgrdexpenseitems.Rows(1).Cells(3).Value = "95.5"
+                       Assert.Equal({Bank, Income}, { .dtgrdexpenseitems.Rows(0).Cells(0).FormattedValue, .dtgrdexpenseitems.Rows(1).Cells(0).FormattedValue})
+                       TypeRow(.dtgrdexpenseitems, 0, Nothing, Nothing, "95.5")
+                       TypeRow(.dtgrdexpenseitems, 1, Cash, Nothing, Nothing, "95.5")
                        .btnsave.PerformClick()
                    End With
                End Sub)
         Assert.Equal("Success: The journal entry # " & id & " was updated succesfully.", Ui.LastMessage())
-        Assert.Equal({Today & "|" & id & "|BANK ACCOUNT|95.50|0.00", Today & "|" & id & "|OTHER INCOME|0.00|95.50"}, Journal(description))
+        Assert.Equal({Today & "|" & id & "|BANK ACCOUNT|95.50|0.00", Today & "|" & id & "|CASH AT HAND|0.00|95.50"}, Journal(description))
+    End Sub
+
+    <Fact>
+    Public Sub RefusedJournalLineIsRemovedWithDeleteRowAndTypedAgain()
+        Ui.SignIn()
+        Dim description = Unique("JE ")
+        Assert.Equal("Error: Please select a GL account for line 2.", NewJournal(description, {{Cash, "60", Nothing}, {Nothing, Nothing, "60"}}))
+        ' After the refused save the grid still has its entry row.
+        Dim credits = Ui.Read(Function()
+                                  With Ui.App.frmmain.usrctrlcreatejournalentries
+                                      DeleteRow(Ui.App.frmmain.usrctrlcreatejournalentries, 1, .mnudeleterow)
+                                      Dim shown = .txtcredits.Text
+                                      TypeRow(.dtgrdexpenseitems, .dtgrdexpenseitems.Rows.Count - 1, Income, description, Nothing, "60")
+                                      .btnsave.PerformClick()
+                                      Return shown
+                                  End With
+                              End Function)
+        Assert.Equal("0.00", credits)
+        Assert.Matches("^Success: The journal entry # \d+ was created succesfully$", Ui.LastMessage())
+        Dim id = IdIn(Ui.LastMessage())
+        Assert.Equal({Today & "|" & id & "|CASH AT HAND|60.00|0.00", Today & "|" & id & "|OTHER INCOME|0.00|60.00"}, Journal(description))
     End Sub
 
     <Fact>
     Public Sub DeleteJournalEntry()
         Ui.SignIn()
         Dim description = Unique("JE ")
-        NewJournal(description, {{1, 40, 0}, {12, 0, 40}})
+        NewJournal(description, {{Cash, "40", Nothing}, {Income, Nothing, "40"}})
         Journal(description)
         Ui.Run(Sub() OnFirstRow(Ui.App.frmmain.usrctrlaccounting.lstrecords, Ui.App.frmmain.usrctrlaccounting.mnudeleterecord))
         Assert.EndsWith("Success: The resource was deleted.", Ui.LastMessage())
@@ -237,10 +276,17 @@ Public Class AccountingTests
         Dim cache = Type.GetType("System.Runtime.Caching.MemoryCache, System.Runtime.Caching, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a").GetProperty("Default").GetValue(Nothing)
         cache.Remove("offices")
         Dim description = Unique("JE ")
-        Dim head = IdIn(NewJournal(description, {{1, 10, 0}, {12, 0, 10}}))
-        Dim other = IdIn(NewJournal(description, {{1, 20, 0}, {12, 0, 20}}, branch))
+        Dim head = IdIn(NewJournal(description, {{Cash, "10", Nothing}, {Income, Nothing, "10"}}))
+        Dim other = IdIn(NewJournal(description, {{Cash, "20", Nothing}, {Income, Nothing, "20"}}, branch))
         Assert.Equal(4, Journal(description).Count)
         Assert.Equal({Today & "|" & other & "|CASH AT HAND|20.00|0.00", Today & "|" & other & "|OTHER INCOME|0.00|20.00"}, Journal(description, branch))
+        ' The choice stays, and ALL OFFICES shows every line again.
+        Assert.Equal(branch & "|4", Ui.Read(Function()
+                                                Dim screen = Ui.App.frmmain.usrctrlaccounting
+                                                Dim chosen = screen.cbooffices.Text
+                                                screen.cbooffices.Text = "ALL OFFICES"
+                                                Return chosen & "|" & screen.lstrecords.Items.Count
+                                            End Function))
         Assert.Equal({Today & "|" & head & "|CASH AT HAND|10.00|0.00", Today & "|" & head & "|OTHER INCOME|0.00|10.00"}, Journal(description, "HEAD OFFICE"))
     End Sub
 
@@ -325,6 +371,13 @@ Public Class AccountingTests
         Dim landlord = NewVendor(prefix & " ESTATES", "LANDLORD")
         Assert.Equal(2, VendorList(prefix).Count)
         Assert.Equal({landlord & "|" & prefix & " ESTATES|BOX 77|0722000001"}, VendorList(prefix, "LANDLORD"))
+        ' The choice stays, and ALL VENDOR TYPES shows both again.
+        Assert.Equal("LANDLORD|2", Ui.Read(Function()
+                                               Dim screen = Ui.App.frmmain.usrctrlexpenses
+                                               Dim chosen = screen.cbovendortypes.Text
+                                               screen.cbovendortypes.Text = "ALL VENDOR TYPES"
+                                               Return chosen & "|" & screen.lstrecords.Items.Count
+                                           End Function))
         Assert.Empty(VendorList(prefix, "UTILITY"))
     End Sub
 
@@ -351,9 +404,9 @@ Public Class AccountingTests
         End With
     End Sub
 
-    ''' <summary>Expenses → ADD → Create Payment Voucher or Create Bill: one OFFICE RENT line,
-    ''' quantity × 100 plus 10 shipping.</summary>
-    Private Shared Function NewExpense(bill As Boolean, vendor As String, reference As String, quantity As Integer) As Integer
+    ''' <summary>Expenses → ADD → Create Payment Voucher or Create Bill: OFFICE RENT lines of the quantities
+    ''' × 100, picked and typed in the entry row, plus 10 shipping; returns the message.</summary>
+    Private Shared Function SaveExpense(bill As Boolean, vendor As String, reference As String, ParamArray quantities As String()) As String
         Ui.Run(Sub()
                    Ui.App.frmmain.btnexpenses.PerformClick()
                    If bill Then Ui.App.frmmain.usrctrlexpenses.mnucreatebill.PerformClick() Else Ui.App.frmmain.usrctrlexpenses.mnucreatepaymentvoucher.PerformClick()
@@ -364,17 +417,19 @@ Public Class AccountingTests
                        .txtduedate.Value = Date.Today.AddDays(30)
                        .txtreferenceno.Text = reference
                        If Not bill Then .cbopaymentmethods.Text = "CASH"
-                       Dim row = .dtgrdexpenseitems.Rows(.dtgrdexpenseitems.Rows.Add())
-                       row.Cells(0).Value = 10
-                       row.Cells(1).Value = "RENT"
-                       row.Cells(2).Value = CStr(quantity)
-                       row.Cells(3).Value = "100"
-                       .dtgrdexpenseitems.CurrentCell = row.Cells(1)
+                       For Each quantity In quantities
+                           TypeRow(.dtgrdexpenseitems, .dtgrdexpenseitems.Rows.Count - 1, Rent, "RENT", quantity, "100")
+                       Next
                        .txtshippingamount.Text = "10"
                        .btnsave.PerformClick()
                    End With
                End Sub)
-        Assert.Matches("^Success: The expense # \d+ was created succesfully$", Ui.LastMessage())
+        Return Ui.LastMessage()
+    End Function
+
+    ''' <summary>SaveExpense with one line, which must succeed; returns the expense id.</summary>
+    Private Shared Function NewExpense(bill As Boolean, vendor As String, reference As String, quantity As Integer) As Integer
+        Assert.Matches("^Success: The expense # \d+ was created succesfully$", SaveExpense(bill, vendor, reference, CStr(quantity)))
         Return IdIn(Ui.LastMessage())
     End Function
 
@@ -401,12 +456,37 @@ Public Class AccountingTests
                    With Ui.App.frmmain.usrctrlcreateexpense
                        Assert.Equal("&UPDATE", .btnsave.Text)
                        Assert.Equal("CASH", .cbopaymentmethods.Text)
-                       .dtgrdexpenseitems.Rows(0).Cells(2).Value = "3"
+                       Assert.Equal(Rent, .dtgrdexpenseitems.Rows(0).Cells(0).FormattedValue)
+                       TypeRow(.dtgrdexpenseitems, 0, Nothing, Nothing, "3")
+                       Dim c0 = CType(.dtgrdexpenseitems.Rows(0).Cells(0), DataGridViewComboBoxCell)
                        .btnsave.PerformClick()
                    End With
                End Sub)
         Assert.Equal("Success: The expense # " & id & " was updated succesfully.", Ui.LastMessage())
         Assert.Equal({Today & "|" & id & "|Payment Voucher|" & reference & "|" & vendor & "|310.00|310.00|0.00"}, ExpenseList(reference))
+    End Sub
+
+    <Fact>
+    Public Sub RefusedBillLinesAreRemovedWithDeleteRowAndTheTotalFollows()
+        Ui.SignIn()
+        Dim vendor = Unique("ACME ")
+        NewVendor(vendor)
+        Dim reference = Unique("BILL")
+        ' Quantity 0 passes the form's check but not the server's.
+        Assert.Equal("Error: Please enter a quantity for row 3.", SaveExpense(True, vendor, reference, "5", "1", "0"))
+        Dim total = Ui.Read(Function()
+                                With Ui.App.frmmain.usrctrlcreateexpense
+                                    DeleteRow(Ui.App.frmmain.usrctrlcreateexpense, 2, .mnudeleterow)
+                                    DeleteRow(Ui.App.frmmain.usrctrlcreateexpense, 1, .mnudeleterow)
+                                    Dim shown = .txtgrandtotal.Text
+                                    TypeRow(.dtgrdexpenseitems, .dtgrdexpenseitems.Rows.Count - 1, Rent, "RENT", "2", "100")
+                                    .btnsave.PerformClick()
+                                    Return shown
+                                End With
+                            End Function)
+        Assert.Equal("510.00", total)
+        Assert.Matches("^Success: The expense # \d+ was created succesfully$", Ui.LastMessage())
+        Assert.Equal({Today & "|" & IdIn(Ui.LastMessage()) & "|Bill|" & reference & "|" & vendor & "|710.00|0.00|710.00"}, ExpenseList(reference))
     End Sub
 
     <Fact>
