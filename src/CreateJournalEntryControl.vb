@@ -3,6 +3,10 @@ Imports SelmeLix.CLS
 
 Public Class CreateJournalEntryControl
     Public ResourceId As Integer
+    ''' <summary>
+    ''' Row chosen by the last right-click, used by mnudeleterow_Click.
+    ''' </summary>
+    Private RowIndex As Integer = 0
 
     Public Sub LoadDefaults()           'used to refresh the control to default values
         Try
@@ -102,7 +106,7 @@ Public Class CreateJournalEntryControl
             For Each row As DataGridViewRow In dtgrdexpenseitems.Rows
                 Dim objJournalEntryItem As New JournalEntryItemsData
                 Dim accountscell As DataGridViewComboBoxCell = row.Cells(0)
-                objJournalEntryItem.gl_account_id = accountscell.Value
+                objJournalEntryItem.gl_account_id = GlAccounts.AccountId(accountscell)
                 objJournalEntryItem.description = row.Cells(1).Value
 
                 Dim amount As Double = 0
@@ -146,6 +150,7 @@ Public Class CreateJournalEntryControl
             dtgrdexpenseitems.AllowUserToAddRows = True
         Catch ex As Exception
             btnsave.Enabled = True
+            dtgrdexpenseitems.AllowUserToAddRows = True
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
@@ -155,11 +160,11 @@ Public Class CreateJournalEntryControl
             ' The event also fires while LoadDefaults is rebuilding the columns. The four-column
             ' check skips those calls, and RowIndex -1 is the header row.
             If dtgrdexpenseitems.ColumnCount = 4 And e.RowIndex > -1 Then
-                If e.ColumnIndex = 2 Then
+                If e.ColumnIndex = 2 And CStr(dtgrdexpenseitems.Rows(e.RowIndex).Cells(2).Value) <> "" Then
                     dtgrdexpenseitems.Rows(e.RowIndex).Cells(3).Value = ""
                 End If
 
-                If e.ColumnIndex = 3 Then
+                If e.ColumnIndex = 3 And CStr(dtgrdexpenseitems.Rows(e.RowIndex).Cells(3).Value) <> "" Then
                     dtgrdexpenseitems.Rows(e.RowIndex).Cells(2).Value = ""
                 End If
 
@@ -176,6 +181,24 @@ Public Class CreateJournalEntryControl
             ' every dirty change raises CellValueChanged at once, so totals follow each keystroke
             ' or selection.
             dtgrdexpenseitems.CommitEdit(DataGridViewDataErrorContexts.Commit)
+        End If
+    End Sub
+
+    Private Sub mnudeleterow_Click(sender As Object, e As EventArgs) Handles mnudeleterow.Click
+        ' As on the expense form: the new row and the last remaining row are kept.
+        If Not dtgrdexpenseitems.Rows(RowIndex).IsNewRow And dtgrdexpenseitems.Rows.Count > 1 Then
+            dtgrdexpenseitems.Rows.RemoveAt(RowIndex)
+            CalculateTotal()
+        End If
+    End Sub
+
+    Private Sub dtgrdexpenseitems_CellMouseUp(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dtgrdexpenseitems.CellMouseUp
+        ' A right-click selects the row, records it for mnudeleterow and shows the menu at the cursor.
+        If e.Button = MouseButtons.Right AndAlso e.RowIndex >= 0 Then
+            dtgrdexpenseitems.Rows(e.RowIndex).Selected = True
+            RowIndex = e.RowIndex
+            dtgrdexpenseitems.CurrentCell = dtgrdexpenseitems.Rows(e.RowIndex).Cells(1)
+            ItemsContextMenu.Show(Cursor.Position)
         End If
     End Sub
 
