@@ -458,7 +458,6 @@ Public Class AccountingTests
                        Assert.Equal("CASH", .cbopaymentmethods.Text)
                        Assert.Equal(Rent, .dtgrdexpenseitems.Rows(0).Cells(0).FormattedValue)
                        TypeRow(.dtgrdexpenseitems, 0, Nothing, Nothing, "3")
-                       Dim c0 = CType(.dtgrdexpenseitems.Rows(0).Cells(0), DataGridViewComboBoxCell)
                        .btnsave.PerformClick()
                    End With
                End Sub)

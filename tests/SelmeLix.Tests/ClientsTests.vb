@@ -234,6 +234,7 @@ Public Class ClientsTests
     Public Sub CreateBusinessClient()
         Dim name = Unique("BIZ")
         Dim msg = FillNewClient("BUSINESS", "", "", name)
+        Ui.WaitClosed(Function() Ui.App.frmcreateclient)
         Assert.Matches("^Success: The client # \d+ was created succesfully$", msg)
         Search(name)
         Assert.Matches("^\d+ \| HEAD OFFICE \| " & name & " \| 0722333444 \| ACTIVE$", Ui.Read(Function() Rows(List.lstrecords)(0)))
@@ -244,6 +245,7 @@ Public Class ClientsTests
         Dim last = Unique("NF")
         Assert.Equal("Validation: Please enter a firstname.", FillNewClient("INDIVIDUAL", "", last, ""))
         Ui.Run(Sub() Ui.App.frmcreateclient.btncancel.PerformClick())
+        Ui.WaitClosed(Function() Ui.App.frmcreateclient)
         Search(last)
         Assert.Empty(Ui.Read(Function() Rows(List.lstrecords)))
     End Sub
@@ -527,6 +529,7 @@ Public Class ClientsTests
                        .btnsave.PerformClick()
                    End With
                End Sub)
+        Ui.WaitClosed(Function() Ui.App.frmaccountstatus)
         Assert.Equal("Success: The new status was applied succesfully", Ui.LastMessage())
         Assert.Equal("INACTIVE", Ui.Read(Function() Account.lblaccountstatus.Text))
     End Sub

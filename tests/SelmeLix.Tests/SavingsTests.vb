@@ -117,6 +117,7 @@ Public Class SavingsTests
                    fill(f)
                    If f.Visible Then f.Close()
                End Sub)
+        Ui.WaitClosed(form)
     End Sub
 
     ' ---- jobs ----

@@ -174,7 +174,7 @@ Public Class SettingsTests
             Ui.WaitUntil(Function() Ui.App.frmchangepassword.Visible)
             Dim typed = Ui.Read(Function() Ui.App.frmchangepassword.txtoldpassword.Text & Ui.App.frmchangepassword.txtnewpassword.Text & Ui.App.frmchangepassword.txtconfirmnewpassword.Text)
             Ui.Run(Sub() Ui.App.frmchangepassword.btncancel.PerformClick())
-            Closed(Function() Ui.App.frmchangepassword)
+            Ui.WaitClosed(Function() Ui.App.frmchangepassword)
             Assert.Equal("", typed)
         Next
     End Sub

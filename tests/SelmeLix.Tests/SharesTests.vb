@@ -254,6 +254,7 @@ Public Class SharesTests
                        .btnsave.PerformClick()
                    End With
                End Sub)
+        Ui.WaitClosed(Function() Ui.App.frmapplycharge)
         Assert.Equal("Success: The charge was created succesfully.", Ui.LastMessage())
         Dim rs = Rows()
         Assert.Equal(before + 1, rs.Count)
@@ -306,6 +307,7 @@ Public Class SharesTests
                        .btnsave.PerformClick()
                    End With
                End Sub)
+        Ui.WaitClosed(Function() Ui.App.frmaccountstatus)
         Assert.Equal("Success: The new status was applied succesfully", Ui.LastMessage())
         Assert.Equal("PENDING APPROVAL", Ui.Read(Function() Ui.App.frmmain.usrctrlsharesaccount.lblaccountstatus.Text))
     End Sub

@@ -20,6 +20,7 @@ Friend Module Ui
     ''' <summary>How the next confirmation boxes are answered.</summary>
     Public Answer As DialogResult = DialogResult.Yes
     Public ServerUrl As String
+    Private Declare Sub ExitAtOnce Lib "libc" Alias "_exit" (status As Integer)
     Private pump As Control
     Private started As Boolean
     Private signedIn As Boolean
@@ -40,9 +41,16 @@ Friend Module Ui
         listener.Stop()
         Dim root As String = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(GetType(Ui).Assembly.Location), "..", "..", "..", "..", ".."))
         Dim exe As String = Path.Combine(root, "stubs", "Server", "bin", "Debug", "net48", "Server.exe")
-        Dim server As Process = Process.Start(New ProcessStartInfo("mono", """" & exe & """ " & port) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim server As Process = Process.Start(New ProcessStartInfo("mono", """" & exe & """ " & port) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
         server.BeginOutputReadLine()
-        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() If Not server.HasExited Then server.Kill()
+        server.BeginErrorReadLine()
+        ' At exit Mono aborts the UI thread and waits for it, forever if a failed test left it where an
+        ' abort can't reach (a modal loop inside a Finally); so the process ends here, with the runner's code.
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
+                                                            If Not server.HasExited Then server.Kill()
+                                                            Console.Out.Flush()
+                                                            ExitAtOnce(Environment.ExitCode)
+                                                        End Sub
         ServerUrl = "http://127.0.0.1:" & port
         For i = 1 To 100
             Try
@@ -83,14 +91,28 @@ Friend Module Ui
 
     ''' <summary>Runs an action on the UI thread and waits for it.</summary>
     Public Sub Run(action As Action)
-        Start()
-        pump.Invoke(action)
+        Read(Function()
+                 action()
+                 Return True
+             End Function)
     End Sub
 
-    ''' <summary>Reads a value on the UI thread.</summary>
+    ''' <summary>Reads a value on the UI thread, waiting a minute at most: a modal form that a failed
+    ''' step leaves open inside the call would otherwise hold the test, and the whole run, forever.</summary>
     Public Function Read(Of T)(getter As Func(Of T)) As T
         Start()
-        Return CType(pump.Invoke(getter), T)
+        Dim result As T
+        Dim failure As Exception = Nothing
+        Dim done = pump.BeginInvoke(New Action(Sub()
+                                                   Try
+                                                       result = getter()
+                                                   Catch ex As Exception
+                                                       failure = ex
+                                                   End Try
+                                               End Sub))
+        If Not done.AsyncWaitHandle.WaitOne(TimeSpan.FromMinutes(1)) Then Throw New TimeoutException("The UI thread did not finish the step (a modal form left open?)")
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+        Return result
     End Function
 
     ''' <summary>Starts an action that opens a modal form, without waiting for it.</summary>
