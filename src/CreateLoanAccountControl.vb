@@ -305,6 +305,15 @@ Public Class CreateLoanAccountControl
         End Try
     End Sub
 
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        ClearFields()
+        With frmmain.usrctrlclientaccount
+            .ResourceId = ClientId
+            .LoadAccounts()
+            .BringToFront()
+        End With
+    End Sub
+
     ''' <summary>
     ''' The property names become the JSON keys sent to "loans_accounts", so renaming one changes
     ''' the request.

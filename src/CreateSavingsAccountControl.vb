@@ -104,6 +104,14 @@ Public Class CreateSavingsAccountControl
 
     End Sub
 
+    Private Sub btncancel_Click(sender As Object, e As EventArgs) Handles btncancel.Click
+        ClearFields()
+        With frmmain.usrctrlclientaccount
+            .ResourceId = ClientId
+            .LoadAccounts()
+            .BringToFront()
+        End With
+    End Sub
 
     Private Sub txtdate_ValueChanged(sender As Object, e As EventArgs) Handles txtdate.ValueChanged
         ' Any value change counts as choosing a date and clears the blank-format flag.

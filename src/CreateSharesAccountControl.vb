@@ -114,6 +114,15 @@ Public Class CreateSharesAccountControl
         End Try
     End Sub
 
+    Private Sub btncancel_Click(sender As Object, e As EventArgs) Handles btncancel.Click
+        ClearFields()
+        With frmmain.usrctrlclientaccount
+            .ResourceId = Me.ClientId
+            .LoadAccounts()
+            .BringToFront()
+        End With
+    End Sub
+
     Private Sub cboproducts_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboproducts.SelectedIndexChanged
         If cboproducts.Text = "SELECT PRODUCT" Then
             Exit Sub

@@ -150,6 +150,17 @@ Public Class LoansTests
     End Sub
 
     <Fact>
+    Public Sub CancelLoanAccountCreationReturnsToTheClientWithNothingSaved()
+        NewLoan(NewClient().Item1, "12000", "6", save:=False)
+        Ui.Run(Sub()
+                   Ui.App.frmmain.usrctrlcreateloanaccount.Button1.PerformClick()
+                   Dim accounts = Ui.App.frmmain.usrctrlclientaccount
+                   Assert.Equal(0, accounts.Parent.Controls.GetChildIndex(accounts))
+                   Assert.Equal(0, accounts.lstrecords.Items.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub LoanAccountsAreListedSearchedAndOpened()
         Dim client = NewClient()
         Dim loan = NewLoan(client.Item1, "20000", "6")

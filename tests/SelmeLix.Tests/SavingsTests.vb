@@ -163,6 +163,28 @@ Public Class SavingsTests
     End Sub
 
     <Fact>
+    Public Sub CancelCreateSavingsAccountReturnsToTheClientWithNothingSaved()
+        Dim id = Client()
+        Ui.Run(Sub()
+                   With Ui.App.frmmain.usrctrlclientaccount
+                       .ResourceId = id
+                       .LoadAccounts()
+                       .mnucreatesavingsaccount.PerformClick()
+                   End With
+                   With Ui.App.frmmain.usrctrlcreatesavingsaccount
+                       .cboproducts.Text = "ORDINARY SAVINGS"
+                       .cboautopayinterest.Text = "RE-INVESTMENT PLAN"
+                       .btncancel.PerformClick()
+                   End With
+               End Sub)
+        Ui.Run(Sub()
+                   Dim accounts = Ui.App.frmmain.usrctrlclientaccount
+                   Assert.Equal(0, accounts.Parent.Controls.GetChildIndex(accounts))
+                   Assert.Equal(0, accounts.lstrecords.Items.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DepositAndWithdrawKeepTheMinimumBalance()
         NewAccount(Client())
         Transact(Function(a) a.btndeposit, 10000)

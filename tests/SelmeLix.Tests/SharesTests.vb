@@ -158,6 +158,28 @@ Public Class SharesTests
     End Sub
 
     <Fact>
+    Public Sub CancelCreateSharesAccountReturnsToTheClientWithNothingSaved()
+        Dim id = Client()
+        Ui.Run(Sub()
+                   With Ui.App.frmmain.usrctrlclientaccount
+                       .ResourceId = id
+                       .LoadAccounts()
+                       .mnucreatesharesaccount.PerformClick()
+                   End With
+                   With Ui.App.frmmain.usrctrlcreatesharesaccount
+                       .txtdate.Value = Date.Today
+                       .cboproducts.SelectedIndex = 1
+                       .btncancel.PerformClick()
+                   End With
+               End Sub)
+        Ui.Run(Sub()
+                   Dim accounts = Ui.App.frmmain.usrctrlclientaccount
+                   Assert.Equal(0, accounts.Parent.Controls.GetChildIndex(accounts))
+                   Assert.Equal(0, accounts.lstrecords.Items.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub BuyAndRedeemShares()
         Dim account = NewAccount(Client())
         Open(account)
