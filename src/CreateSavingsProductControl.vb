@@ -170,6 +170,14 @@ Public Class CreateSavingsProductControl
         cbosavingscontrol.Text = "SELECT ACCOUNT"
     End Sub
 
+    Private Sub btncancel_Click(sender As Object, e As EventArgs) Handles btncancel.Click
+        ClearFields()
+        With frmmain.usrctrlbankproducts
+            .ProductType = "SAVINGS"
+            .LoadSavingsProducts()
+        End With
+    End Sub
+
     ''' <summary>
     ''' This runs on every keystroke. Any positive value resets all three interest choices to their
     ''' prompts. Text that is not numeric, such as an empty box, leaves the combos as they are.

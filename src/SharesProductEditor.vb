@@ -193,4 +193,12 @@ Public Class SharesProductEditor
         cbocurrencies.Text = "SELECT CURRENCY"
         cboglaccounts.Text = "SELECT ACCOUNT"
     End Sub
+
+    Private Sub btncancel_Click(sender As Object, e As EventArgs) Handles btncancel.Click
+        ClearFields()
+        With frmmain.usrctrlbankproducts
+            .ProductType = "SHARES"
+            .LoadSharesProducts()
+        End With
+    End Sub
 End Class

@@ -235,4 +235,12 @@ Public Class usrctrlcreateloanproduct
         btnsave.Text = "&SAVE"
         btnsave.Enabled = True
     End Sub
+
+    Private Sub btncancel_Click(sender As Object, e As EventArgs) Handles btncancel.Click
+        ClearFields()
+        With frmmain.usrctrlbankproducts
+            .ProductType = "LOANS"
+            .LoadLoansProducts()
+        End With
+    End Sub
 End Class

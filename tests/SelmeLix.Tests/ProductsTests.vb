@@ -183,6 +183,27 @@ Public Class ProductsTests
                End Sub)
     End Sub
 
+    ''' <summary>Edits a new product of the kind, changes its description and presses CANCEL: the
+    ''' kind's list is in front with the product unchanged, and ADD then opens an empty editor.</summary>
+    Private Shared Sub CancelProductJob(kind As String, editor As Func(Of UserControl), list As String)
+        OpenProducts(kind)
+        Dim name = Unique("CAN")
+        NewProduct(kind, name)
+        Dim row = SearchProducts(name).Single()
+        EditFirstProduct()
+        Dim field = Function(n As String) editor().Controls.Find(n, True)(0)
+        Ui.Run(Sub()
+                   field("txtdescription").Text = "CHANGED"
+                   CType(field("btncancel"), Button).PerformClick()
+                   Dim products = Ui.App.frmmain.usrctrlbankproducts
+                   Assert.Equal(0, products.Parent.Controls.GetChildIndex(products))
+                   Assert.Equal("Home ➤ Settings ➤ Products ➤ " & list, Ui.App.frmmain.lblnavigation.Text)
+               End Sub)
+        Assert.Equal(row, SearchProducts(name).Single())
+        Ui.Run(Sub() Ui.App.frmmain.usrctrlbankproducts.btnadd.PerformClick())
+        Assert.Equal("|&SAVE", Ui.Read(Function() field("txtproductname").Text & "|" & field("btnsave").Text))
+    End Sub
+
     ''' <summary>Creates a product on the kind's tab, then deletes it from the list's menu.</summary>
     Private Shared Sub DeleteProductJob(kind As String)
         OpenProducts(kind)
@@ -361,6 +382,11 @@ Public Class ProductsTests
     End Sub
 
     <Fact>
+    Public Sub CancelSavingsProductEdit()
+        CancelProductJob("SAVINGS", Function() Ui.App.frmmain.usrctrlcreatesavingsproduct, "Savings Products")
+    End Sub
+
+    <Fact>
     Public Sub DeleteSavingsProduct()
         DeleteProductJob("SAVINGS")
     End Sub
@@ -383,7 +409,7 @@ Public Class ProductsTests
         Assert.Equal({name, "SCHOOL FEES LOAN", "KES 100,000.00"}, row.Take(3))
         EditFirstProduct()
         Assert.Equal({"LOAN PROCESSING FEE"}, Ui.Read(Function() Ticked(Ui.App.frmmain.usrctrlcreateloanproduct.lstrecords)))
-        ' Saved unchanged: the loan editor has no cancel and stays in update mode until saved.
+        ' Saved unchanged: the loan editor's ADD keeps the mode it was left in.
         Ui.Run(Sub() Ui.App.frmmain.usrctrlcreateloanproduct.btnsave.PerformClick())
         Assert.Matches("Success: The product # \d+ was updated succesfully.", Ui.LastMessage())
     End Sub
@@ -414,6 +440,11 @@ Public Class ProductsTests
         NewProduct("LOANS", name, Sub() Ui.App.frmmain.usrctrlcreateloanproduct.txtdefaultrepayments.Text = "24")
         Assert.Equal("Error: The default repayments must lie between the minimum and the maximum.", Ui.LastMessage())
         Assert.Empty(SearchProducts(name))
+    End Sub
+
+    <Fact>
+    Public Sub CancelLoanProductEdit()
+        CancelProductJob("LOANS", Function() Ui.App.frmmain.usrctrlcreateloanproduct, "Loan Products")
     End Sub
 
     <Fact>
@@ -456,6 +487,11 @@ Public Class ProductsTests
                End Sub)
         Assert.Matches("Success: The product # \d+ was updated succesfully.", Ui.LastMessage())
         Assert.Equal({name, "PREFERENCE SHARES", "80.5", "KES"}, SearchProducts(name).Single())
+    End Sub
+
+    <Fact>
+    Public Sub CancelSharesProductEdit()
+        CancelProductJob("SHARES", Function() Ui.App.frmmain.usrctrlcreatesharesproduct, "Shares Products")
     End Sub
 
     <Fact>
