@@ -122,6 +122,7 @@ Public Class frmmain
     Private Sub btndashboard_Click(sender As Object, e As EventArgs) Handles btndashboard.Click
         usrctrldashboard.BringToFront()
         lblmenuhighlighter.Top = btndashboard.Top
+        lblnavigation.Text = "Home"
     End Sub
 
 

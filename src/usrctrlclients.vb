@@ -136,7 +136,8 @@ Public Class usrctrlclients
     End Sub
     Private Sub txtsearch_TextChanged(sender As Object, e As EventArgs) Handles txtsearch.TextChanged
         Try
-            ' Clearing the box reloads the unfiltered list. Typed text is searched only on Enter.
+            ' Clearing the box reloads the unfiltered list. Typed text is searched on Enter or with the
+            ' magnifier.
             If txtsearch.Text = "" Then
                 txtsearchplaceholder.Visible = True
                 PaginationControl.Page = 1
@@ -158,6 +159,11 @@ Public Class usrctrlclients
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical + vbOKOnly, "Error")
         End Try
+    End Sub
+
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        PaginationControl.Page = 1
+        GetRecords()
     End Sub
 
     Private Sub lstrecords_DoubleClick(sender As Object, e As EventArgs) Handles lstrecords.DoubleClick

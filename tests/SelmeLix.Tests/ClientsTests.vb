@@ -187,6 +187,29 @@ Public Class ClientsTests
         Assert.Equal({ids(0) & " | HEAD OFFICE | JANE  " & name & "01 | 0711000001 | INACTIVE"}, Ui.Read(Function() Rows(List.lstrecords)))
     End Sub
 
+    <Fact>
+    Public Sub MagnifierSearchesClients()
+        Dim name = Unique("MG")
+        Dim id = NewClient(name)
+        NewClient(Unique("MG"))
+        Ui.Run(Sub()
+                   Ui.App.frmmain.btnclients.PerformClick()
+                   List.txtsearch.Text = name
+                   List.Button4.PerformClick()
+               End Sub)
+        Assert.Equal({id & " | HEAD OFFICE | JANE  " & name & " | 0711000001 | ACTIVE"}, Ui.Read(Function() Rows(List.lstrecords)))
+    End Sub
+
+    <Fact>
+    Public Sub HomeShowsItsOwnName()
+        Ui.SignIn()
+        Ui.Run(Sub()
+                   Ui.App.frmmain.btnclients.PerformClick()
+                   Ui.App.frmmain.btndashboard.PerformClick()
+               End Sub)
+        Assert.Equal("Home", Ui.Read(Function() Ui.App.frmmain.lblnavigation.Text))
+    End Sub
+
     ' ---- frmcreateclient ----
 
     ''' <summary>Clients → ADD → frmcreateclient filled as a person or a business → SAVE; returns the messages.</summary>
