@@ -95,8 +95,9 @@ Public Class JournalEntries
                     End If
                     Count = Count + 1
                 Next
-                ' Under Mono the current cell's editor (EditOnEnter) was opened before the fill and would write its old text back.
-                .dtgrdexpenseitems.CancelEdit()
+                ' Under Mono the current cell's editor (EditOnEnter) opened before the fill; it is refreshed to
+                ' show the loaded account, which it would otherwise overwrite with its old text.
+                .dtgrdexpenseitems.RefreshEdit()
                 ' Runs once, after every line item is in the grid.
                 .CalculateTotal()
             End With

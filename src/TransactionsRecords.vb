@@ -146,8 +146,9 @@ Public Class Expenses
                     .dtgrdexpenseitems.Rows(r).Cells(3).Value = Format(CDbl(obj("unit_price")), "#,##0.00")
                     r += 1
                 Next
-                ' Under Mono the current cell's editor (EditOnEnter) was opened before the fill and would write its old text back.
-                .dtgrdexpenseitems.CancelEdit()
+                ' Under Mono the current cell's editor (EditOnEnter) opened before the fill; it is refreshed to
+                ' show the loaded account, which it would otherwise overwrite with its old text.
+                .dtgrdexpenseitems.RefreshEdit()
 
                 ' If a bill has several payments, the fields show the last one.
                 For Each obj In oRec.JsonObj("expenses_payments")
