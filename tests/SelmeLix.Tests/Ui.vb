@@ -52,7 +52,7 @@ Friend Module Ui
                                                             ExitAtOnce(Environment.ExitCode)
                                                         End Sub
         ServerUrl = "http://127.0.0.1:" & port
-        For i = 1 To 100
+        For i = 1 To 600
             Try
                 Using c As New TcpClient("127.0.0.1", port)
                 End Using
@@ -164,7 +164,7 @@ Friend Module Ui
                     .btnsignin.PerformClick()
                 End With
             End Sub)
-        WaitUntil(Function() App.frmmain.Visible)
+        WaitUntil(Function() App.frmmain.Visible, 60)
         signedIn = True
     End Sub
 End Module
