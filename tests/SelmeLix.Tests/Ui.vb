@@ -52,12 +52,17 @@ Friend Module Ui
                                                             ExitAtOnce(Environment.ExitCode)
                                                         End Sub
         ServerUrl = "http://127.0.0.1:" & port
+        ' Waits until the server answers HTTP (401 before sign-in), which also warms it up: under load a cold
+        ' server's first reply can outlast the program's 10 second request timeout.
         For i = 1 To 600
             Try
-                Using c As New TcpClient("127.0.0.1", port)
+                Using c As New WebClient
+                    c.DownloadString(ServerUrl & "/offices")
                 End Using
                 Exit For
-            Catch ex As SocketException
+            Catch ex As WebException When ex.Response IsNot Nothing
+                Exit For
+            Catch ex As WebException
                 Thread.Sleep(100)
             End Try
         Next
@@ -125,7 +130,7 @@ Friend Module Ui
     Public Sub WaitUntil(condition As Func(Of Boolean), Optional seconds As Integer = 20)
         Dim until As Date = Now.AddSeconds(seconds)
         Do Until Read(condition)
-            If Now > until Then Throw New TimeoutException("UI condition not met")
+            If Now > until Then Throw New TimeoutException("UI condition not met (last message: " & LastMessage() & ")")
             Thread.Sleep(50)
         Loop
     End Sub
