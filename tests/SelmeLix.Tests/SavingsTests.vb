@@ -40,9 +40,9 @@ Public Class SavingsTests
                        End Function)
     End Function
 
-    ''' <summary>Client screen → ADD ACCOUNT → Create Savings Account → the seed product → save;
-    ''' then opens the account as the accounts list does.</summary>
-    Private Shared Function NewAccount(clientId As Integer, Optional createdOn As Date = Nothing, Optional check As Action(Of CreateSavingsAccountControl) = Nothing) As Integer
+    ''' <summary>Client screen → ADD ACCOUNT → Create Savings Account → the seed product → save (unless
+    ''' told not to; then 0); then opens the account as the accounts list does.</summary>
+    Private Shared Function NewAccount(clientId As Integer, Optional createdOn As Date = Nothing, Optional check As Action(Of CreateSavingsAccountControl) = Nothing, Optional save As Boolean = True) As Integer
         Ui.Run(Sub()
                    With Ui.App.frmmain.usrctrlclientaccount
                        .ResourceId = clientId
@@ -54,9 +54,10 @@ Public Class SavingsTests
                        .cboproducts.Text = "ORDINARY SAVINGS"
                        .cboautopayinterest.Text = "RE-INVESTMENT PLAN"
                        If check IsNot Nothing Then check(Ui.App.frmmain.usrctrlcreatesavingsaccount)
-                       .btnsave.PerformClick()
+                       If save Then .btnsave.PerformClick()
                    End With
                End Sub)
+        If Not save Then Return 0
         Assert.Matches("Success: The account # \d+ was created succesfully", Ui.LastMessage())
         Dim id = IdIn(Ui.LastMessage())
         Open(id)
@@ -167,20 +168,9 @@ Public Class SavingsTests
 
     <Fact>
     Public Sub CancelCreateSavingsAccountReturnsToTheClientWithNothingSaved()
-        Dim id = Client()
+        NewAccount(Client(), save:=False)
         Ui.Run(Sub()
-                   With Ui.App.frmmain.usrctrlclientaccount
-                       .ResourceId = id
-                       .LoadAccounts()
-                       .mnucreatesavingsaccount.PerformClick()
-                   End With
-                   With Ui.App.frmmain.usrctrlcreatesavingsaccount
-                       .cboproducts.Text = "ORDINARY SAVINGS"
-                       .cboautopayinterest.Text = "RE-INVESTMENT PLAN"
-                       .btncancel.PerformClick()
-                   End With
-               End Sub)
-        Ui.Run(Sub()
+                   Ui.App.frmmain.usrctrlcreatesavingsaccount.btncancel.PerformClick()
                    Dim accounts = Ui.App.frmmain.usrctrlclientaccount
                    Assert.Equal(0, accounts.Parent.Controls.GetChildIndex(accounts))
                    Assert.Equal(0, accounts.lstrecords.Items.Count)

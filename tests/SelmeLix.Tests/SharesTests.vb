@@ -47,8 +47,9 @@ Public Class SharesTests
         Return IdIn(Ui.LastMessage())
     End Function
 
-    ''' <summary>Client screen → ADD ACCOUNT → Create Shares Account → first product → save.</summary>
-    Private Shared Function NewAccount(id As Integer, Optional check As Action(Of CreateSharesAccountControl) = Nothing) As Integer
+    ''' <summary>Client screen → ADD ACCOUNT → Create Shares Account → first product → save (unless told
+    ''' not to; then 0).</summary>
+    Private Shared Function NewAccount(id As Integer, Optional check As Action(Of CreateSharesAccountControl) = Nothing, Optional save As Boolean = True) As Integer
         Dim seen = Ui.Messages.Count
         Ui.Run(Sub()
                    With Ui.App.frmmain.usrctrlclientaccount
@@ -61,9 +62,10 @@ Public Class SharesTests
                        .cboproducts.SelectedIndex = 1
                        .txtaccountnickname.Text = "SAVINGS CLUB"
                        If check IsNot Nothing Then check(Ui.App.frmmain.usrctrlcreatesharesaccount)
-                       .btnsave.PerformClick()
+                       If save Then .btnsave.PerformClick()
                    End With
                End Sub)
+        If Not save Then Return 0
         Dim created = Ui.Messages.Skip(seen).First(Function(m) m.StartsWith("Success: The account # "))
         Return IdIn(created)
     End Function
@@ -159,20 +161,9 @@ Public Class SharesTests
 
     <Fact>
     Public Sub CancelCreateSharesAccountReturnsToTheClientWithNothingSaved()
-        Dim id = Client()
+        NewAccount(Client(), save:=False)
         Ui.Run(Sub()
-                   With Ui.App.frmmain.usrctrlclientaccount
-                       .ResourceId = id
-                       .LoadAccounts()
-                       .mnucreatesharesaccount.PerformClick()
-                   End With
-                   With Ui.App.frmmain.usrctrlcreatesharesaccount
-                       .txtdate.Value = Date.Today
-                       .cboproducts.SelectedIndex = 1
-                       .btncancel.PerformClick()
-                   End With
-               End Sub)
-        Ui.Run(Sub()
+                   Ui.App.frmmain.usrctrlcreatesharesaccount.btncancel.PerformClick()
                    Dim accounts = Ui.App.frmmain.usrctrlclientaccount
                    Assert.Equal(0, accounts.Parent.Controls.GetChildIndex(accounts))
                    Assert.Equal(0, accounts.lstrecords.Items.Count)
