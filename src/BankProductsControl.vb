@@ -261,6 +261,11 @@ Public Class BankProductsControl
         End Try
     End Sub
 
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        usrctrlpagination.Page = 1
+        GetRecords()
+    End Sub
+
     Private Sub lstrecords_MouseClick(sender As Object, e As MouseEventArgs) Handles lstrecords.MouseClick
         'Show contextmenustrip
         If e.Button = MouseButtons.Right Then _

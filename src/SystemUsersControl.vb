@@ -215,6 +215,11 @@ Public Class SystemUsersControl
         End Try
     End Sub
 
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        usrctrlpagination.Page = 1
+        GetRecords()
+    End Sub
+
     Private Sub cbooffices_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles cbooffices.SelectedIndexChanged
         '   AFTER SELECTING CLIENT
         '   TYPE, TAKE THE RECORDS

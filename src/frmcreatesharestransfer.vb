@@ -108,7 +108,11 @@ Public Class frmcreatesharestransfer
                 Dim MyAccountsData As New SharesAccounts
                 MyAccountsData.GetRecord(CDbl(txttransferaccountid.Text))
                 Dim act = MyAccountsData.Account
-                txtclientname.Text = act.Item("first_name") & " " & act.Item("middle_name") & " " & act.Item("last_name")
+                If act.Item("client_type_id") = 1 Then
+                    txtclientname.Text = act.Item("first_name") & " " & act.Item("middle_name") & " " & act.Item("last_name")
+                Else
+                    txtclientname.Text = act.Item("business_name")
+                End If
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")

@@ -46,6 +46,10 @@ Public Class frmsearchvendor
         End Try
     End Sub
 
+    Private Sub btnsearch_Click(sender As Object, e As EventArgs) Handles btnsearch.Click
+        GetRecords()
+    End Sub
+
     Private Sub btnclose_Click(sender As Object, e As EventArgs) Handles btnclose.Click
         Close()
     End Sub

@@ -256,6 +256,11 @@ Public Class usrctrlaccounting
 
     End Sub
 
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        usrctrlpagination.Page = 1
+        GetRecords()
+    End Sub
+
     Private Sub cboaccountstatus_SelectedIndexChanged(sender As Object, e As EventArgs)
 
         If BlnReady = True Then

@@ -258,4 +258,9 @@ Public Class usrctrlaccounts
             MsgBox(ex.Message, vbCritical, "Error")
         End Try
     End Sub
+
+    Private Sub btnsearch_Click(sender As Object, e As EventArgs) Handles btnsearch.Click
+        usrctrlpagination.Page = 1
+        GetRecords()
+    End Sub
 End Class

@@ -160,6 +160,11 @@ Public Class usrctrlcharges
             MsgBox(ex.Message, vbCritical, "Error")
         End Try
     End Sub
+
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        usrctrlpagination.Page = 1
+        GetRecords()
+    End Sub
     Private Sub lstrecords_DoubleClick(sender As Object, e As EventArgs) Handles lstrecords.DoubleClick
         EditRecord()
     End Sub

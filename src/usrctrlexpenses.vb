@@ -162,6 +162,11 @@ Public Class usrctrlexpenses
         End If
     End Sub
 
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        Me.PaginationControl.Page = 1
+        GetRecords()
+    End Sub
+
     Private Sub cboaccountstatus_SelectedIndexChanged(sender As Object, e As EventArgs)
         If BlnReady Then
             Me.PaginationControl.Page = 1

@@ -192,6 +192,11 @@ Public Class usrctrlextensions
         End If
     End Sub
 
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        usrctrlpagination.Page = 1
+        GetRecords()
+    End Sub
+
     Private Sub cboaccountstatus_SelectedIndexChanged(sender As Object, e As EventArgs)
         If BlnReady = True Then
 

@@ -141,6 +141,11 @@ Public Class usrctrloffices
         End Try
     End Sub
 
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        Me.usrctrlpagination.Page = 1
+        GetRecords()
+    End Sub
+
     Private Sub txtsearch_TextChanged(sender As Object, e As EventArgs) Handles txtsearch.TextChanged
         Try
             ' Clearing the box reloads the full list. Other text is only searched when Enter is

@@ -47,7 +47,7 @@ Public Class usrctrlsystemroles
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
-    Private Sub btnsearch_Click(sender As Object, e As EventArgs)
+    Private Sub btnsearch_Click(sender As Object, e As EventArgs) Handles Button4.Click
         usrctrlpagination.Page = 1
         GetRecords()
     End Sub

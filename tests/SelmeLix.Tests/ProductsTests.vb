@@ -262,6 +262,20 @@ Public Class ProductsTests
     End Sub
 
     <Fact>
+    Public Sub ChargesMagnifierSearchesAsEnterDoes()
+        OpenCharges()
+        Dim rows = Ui.Read(Function()
+                               With Ui.App.frmmain.usrctrlcharges
+                                   .txtsearch.Text = "purchase"
+                                   .Button4.PerformClick()
+                                   Return ListRows(.lstrecords)
+                               End With
+                           End Function)
+        Assert.Equal(SearchCharges("purchase").Select(Function(r) r(0)), rows.Select(Function(r) r(0)))
+        Assert.DoesNotContain(rows, Function(r) r(0) = "REGISTRATION FEE")
+    End Sub
+
+    <Fact>
     Public Sub CreateCharge()
         OpenCharges()
         Dim name = Unique("FEE")

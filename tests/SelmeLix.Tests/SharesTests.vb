@@ -18,8 +18,9 @@ Public Class SharesTests
     End Sub
 
     ''' <summary>A new client through Clients → ADD → frmcreateclient (the per-client share limits
-    ''' count all of a client's accounts, so each test has its own client).</summary>
-    Private Shared Function Client() As Integer
+    ''' count all of a client's accounts, so each test has its own client); a business named lastName
+    ''' when business is True.</summary>
+    Private Shared Function Client(Optional business As Boolean = False) As Integer
         Ui.SignIn()
         lastName = "SHR" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
         Ui.Run(Sub() Ui.App.frmmain.btnclients.PerformClick())
@@ -28,10 +29,11 @@ Public Class SharesTests
         Ui.Run(Sub()
                    With Ui.App.frmcreateclient
                        .cbooffices.Text = "HEAD OFFICE"
-                       .cboclienttypes.Text = "INDIVIDUAL"
+                       .cboclienttypes.Text = If(business, "BUSINESS", "INDIVIDUAL")
                        .cboclassifications.SelectedIndex = 1
-                       .txtfirstname.Text = "ANN"
-                       .txtlastname.Text = lastName
+                       .txtfirstname.Text = If(business, "", "ANN")
+                       .txtlastname.Text = If(business, "", lastName)
+                       .txtbusinessname.Text = If(business, lastName, "")
                        .txtidno.Text = "1234"
                        .cbogender.SelectedIndex = 0
                        .txtaddressline1.Text = "BOX 1"
@@ -210,7 +212,9 @@ Public Class SharesTests
     End Sub
 
     <Fact>
-    Public Sub TransferShares()
+    Public Sub TransferSharesShowsTheTargetsName()
+        Dim business = NewAccount(Client(business:=True))
+        Dim businessName = lastName, shown As New List(Of String)
         Dim id = Client()
         Dim target = NewAccount(id)
         Dim source = NewAccount(id)
@@ -221,13 +225,17 @@ Public Class SharesTests
         Ui.Run(Sub()
                    With Ui.App.frmcreatesharestransfer
                        .txtdate.Value = Date.Today
-                       .txttransferaccountid.Text = target
-                       Invoke(Ui.App.frmcreatesharestransfer, "txttransferaccountid_LostFocus", EventArgs.Empty)
+                       For Each account In {business, target}
+                           .txttransferaccountid.Text = account
+                           Invoke(Ui.App.frmcreatesharestransfer, "txttransferaccountid_LostFocus", EventArgs.Empty)
+                           shown.Add(.txtclientname.Text)
+                       Next
                        .txtnoofshares.Text = 6
                        .btnsave.PerformClick()
                    End With
                End Sub)
         Ui.WaitClosed(Function() Ui.App.frmcreatesharestransfer)
+        Assert.Equal({businessName, "ANN  " & lastName}, shown)
         Assert.Equal("9", Shares())
         Assert.Contains(Rows(), Function(r) r(2) = " TRANSFER TO " & target AndAlso r(5) = "6.00")
         Open(target)
