@@ -270,7 +270,7 @@ Partial Class BankProductsControl
         Me.tblfilter.ColumnCount = 2
         Me.tblfilter.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 40.0!))
         Me.tblfilter.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 60.0!))
-        Me.tblfilter.Controls.Add(Me.Panel7, 2, 0)
+        Me.tblfilter.Controls.Add(Me.Panel7, 1, 0)
         Me.tblfilter.Controls.Add(Me.pnlcurrency, 0, 0)
         Me.tblfilter.Dock = System.Windows.Forms.DockStyle.Fill
         Me.tblfilter.Location = New System.Drawing.Point(0, 0)
