@@ -24,8 +24,8 @@ Public Class Banks
 
             For Each myjobj In mrequest.JsonArray
                 With lbox
-                    .Items.Add(myjobj("vendor_id"))
-                    .Items(idx).Tag = myjobj("vendor_id")
+                    .Items.Add(myjobj("bank_id"))
+                    .Items(idx).Tag = myjobj("bank_id")
                     ' Even rows are grey and odd rows white, so rows 0, 2 and 4 get Gainsboro.
                     If idx Mod 2 = 0 Then
                         .Items(.Items.Count - 1).BackColor = System.Drawing.Color.Gainsboro
@@ -36,7 +36,7 @@ Public Class Banks
                     'Add sub-items
                     With .Items(.Items.Count - 1).SubItems
                         ' The order of these Add calls decides which column each value lands in.
-                        .Add(myjobj("vendor_name"))
+                        .Add(myjobj("bank_name"))
                         .Add(myjobj("address_line_1"))
                         .Add(myjobj("telephone"))
                     End With
