@@ -578,7 +578,9 @@ Public Class ClientAccountControl
                 Else
                     ' The preview is shown before upload. If any later step throws, the catch puts
                     ' back the initial image.
-                    picclient.Image = System.Drawing.Image.FromFile(strpicpath)
+                    Using imgFromFile As System.Drawing.Image = System.Drawing.Image.FromFile(strpicpath)
+                        picclient.Image = New Bitmap(imgFromFile)
+                    End Using
 
                     Dim sbPassport As New StringBuilder("")
                     Dim bPassport As Byte() = System.IO.File.ReadAllBytes(strpicpath)
