@@ -114,8 +114,9 @@ Public Class CreateSavingsAccountControl
         End With
     End Sub
 
-    Private Sub txtdate_ValueChanged(sender As Object, e As EventArgs) Handles txtdate.ValueChanged
-        ' Any value change counts as choosing a date and clears the blank-format flag.
+    Private Sub txtdate_ValueChanged(sender As Object, e As EventArgs) Handles txtdate.ValueChanged, txtdate.CloseUp
+        ' Any value change, or closing the calendar, counts as choosing a date and clears the
+        ' blank-format flag.
         txtdate.CustomFormat = "dd/MMM/yyyy"
     End Sub
 
