@@ -168,6 +168,7 @@ Public Class CreateSavingsProductControl
         txtmininterestearningbalance.Text = ""
         cbocurrencies.Text = "SELECT CURRENCY"
         cbosavingscontrol.Text = "SELECT ACCOUNT"
+        cbointerestexpense.Text = "SELECT ACCOUNT"
     End Sub
 
     Private Sub btncancel_Click(sender As Object, e As EventArgs) Handles btncancel.Click
