@@ -65,54 +65,55 @@ Public Class HttpRequest
                 Request.ContentType = "text/xml; charset=utf-8"
             End If
 
-            Dim Response As HttpWebResponse = Request.GetResponse()
-            HttpStatusCode = Response.StatusCode
-            Dim responseStream As Stream = Response.GetResponseStream()
+            Using Response As HttpWebResponse = Request.GetResponse()
+                HttpStatusCode = Response.StatusCode
+                Dim responseStream As Stream = Response.GetResponseStream()
 
-            frmmain.lblgzip.Text = ""
+                frmmain.lblgzip.Text = ""
 
-            If (Response.ContentEncoding.ToLower().Contains("gzip")) Then
-                responseStream = New System.IO.Compression.GZipStream(responseStream, System.IO.Compression.CompressionMode.Decompress)
-                frmmain.lblgzip.Text = "Gzip Enabled"
-            ElseIf (Response.ContentEncoding.ToLower().Contains("deflate")) Then
-                responseStream = New System.IO.Compression.DeflateStream(responseStream, System.IO.Compression.CompressionMode.Decompress)
-                frmmain.lblgzip.Text = "Deflate Enabled"
-            End If
+                If (Response.ContentEncoding.ToLower().Contains("gzip")) Then
+                    responseStream = New System.IO.Compression.GZipStream(responseStream, System.IO.Compression.CompressionMode.Decompress)
+                    frmmain.lblgzip.Text = "Gzip Enabled"
+                ElseIf (Response.ContentEncoding.ToLower().Contains("deflate")) Then
+                    responseStream = New System.IO.Compression.DeflateStream(responseStream, System.IO.Compression.CompressionMode.Decompress)
+                    frmmain.lblgzip.Text = "Deflate Enabled"
+                End If
 
-            Dim reader As StreamReader = New StreamReader(responseStream)
-            Dim strresult As String = reader.ReadToEnd()
-            RawData = strresult
+                Dim reader As StreamReader = New StreamReader(responseStream)
+                Dim strresult As String = reader.ReadToEnd()
+                RawData = strresult
 
-            Dim serializer As JavaScriptSerializer = New JavaScriptSerializer
-            ' Raised from the default so large pages deserialize.
-            serializer.MaxJsonLength = Int32.MaxValue
+                Dim serializer As JavaScriptSerializer = New JavaScriptSerializer
+                ' Raised from the default so large pages deserialize.
+                serializer.MaxJsonLength = Int32.MaxValue
 
-            Dim JSON As Object = serializer.Deserialize(Of Object)(strresult)
+                Dim JSON As Object = serializer.Deserialize(Of Object)(strresult)
 
-            ' An empty body leaves the data, error and paging fields unchanged.
-            If strresult <> "" Then
-                For Each record As KeyValuePair(Of String, Object) In JSON
+                ' An empty body leaves the data, error and paging fields unchanged.
+                If strresult <> "" Then
+                    For Each record As KeyValuePair(Of String, Object) In JSON
 
-                    With record
-                        If (.Key = "data") Then
-                            JsonData = JSON("data")
-                        ElseIf .Key = "errors" Then
-                            BlnError = True
-                            JsonError = JSON("errors")
-                        ElseIf (.Key = "meta") Then
+                        With record
+                            If (.Key = "data") Then
+                                JsonData = JSON("data")
+                            ElseIf .Key = "errors" Then
+                                BlnError = True
+                                JsonError = JSON("errors")
+                            ElseIf (.Key = "meta") Then
 
-                            JsonPage = JSON("meta")("page")
-                            JsonPerPage = JSON("meta")("per_page")
-                            JsonRecordCount = JSON("meta")("count")
-                            JsonTotalPages = JSON("meta")("total_pages")
-                        End If
-                    End With
-                Next
-            End If
+                                JsonPage = JSON("meta")("page")
+                                JsonPerPage = JSON("meta")("per_page")
+                                JsonRecordCount = JSON("meta")("count")
+                                JsonTotalPages = JSON("meta")("total_pages")
+                            End If
+                        End With
+                    Next
+                End If
 
-            reader.Close()
-            Response.Close()
-            responseStream.Close()
+                reader.Close()
+                Response.Close()
+                responseStream.Close()
+            End Using
 
             'reset cursor
             requestingform.Cursor = Cursors.Arrow
@@ -130,33 +131,34 @@ Public Class HttpRequest
                 ' Ends up holding the service's errors.code rather than the HTTP status, and stays
                 ' 0 without an errors key.
                 HttpStatusCode = 0
-                Dim responseStream As Stream = ex.Response.GetResponseStream()
-                Dim reader As StreamReader = New StreamReader(responseStream)
-                Dim strresult As String = reader.ReadToEnd()
-                Dim serializer As JavaScriptSerializer = New JavaScriptSerializer
-                Dim JSON As Object = serializer.Deserialize(Of Object)(strresult)
-                RawData = strresult
+                Using responseStream As Stream = ex.Response.GetResponseStream()
+                    Dim reader As StreamReader = New StreamReader(responseStream)
+                    Dim strresult As String = reader.ReadToEnd()
+                    Dim serializer As JavaScriptSerializer = New JavaScriptSerializer
+                    Dim JSON As Object = serializer.Deserialize(Of Object)(strresult)
+                    RawData = strresult
 
-                For Each recorderror As KeyValuePair(Of String, Object) In JSON
+                    For Each recorderror As KeyValuePair(Of String, Object) In JSON
 
-                    With recorderror
+                        With recorderror
 
-                        If .Key = "errors" Then
-                            JsonError = JSON("errors")
-                            ' errors is read as one object with code, detail and title, not as a
-                            ' list.
-                            HttpStatusCode = JsonError("code")
-                            JsonErrorMessage = JsonError("detail")
-                            JsonErrorTitle = JsonError("title") 'may be useful in the future
+                            If .Key = "errors" Then
+                                JsonError = JSON("errors")
+                                ' errors is read as one object with code, detail and title, not as a
+                                ' list.
+                                HttpStatusCode = JsonError("code")
+                                JsonErrorMessage = JsonError("detail")
+                                JsonErrorTitle = JsonError("title") 'may be useful in the future
 
-                            ' Thrown from the Catch block, so it reaches the caller. Without an
-                            ' errors key nothing is thrown, and only BlnError shows the failure.
-                            Throw New Exception(JsonError("detail"))
+                                ' Thrown from the Catch block, so it reaches the caller. Without an
+                                ' errors key nothing is thrown, and only BlnError shows the failure.
+                                Throw New Exception(JsonError("detail"))
 
-                        End If
+                            End If
 
-                    End With
-                Next
+                        End With
+                    Next
+                End Using
 
             Else
 
@@ -168,6 +170,9 @@ Public Class HttpRequest
                 Throw New Exception(ex.Message)
             End If
 
+        Finally
+            requestingform.Cursor = Cursors.Arrow 'reset cursor
+            frmmain.Cursor = Cursors.Arrow 'reset cursor
         End Try
     End Sub
 
