@@ -60,7 +60,7 @@ Public Class TextMessages
     Public Sub GetRecord(ResourceId As Double)
         Try
             Dim JsonRec As New JSONRequest
-            JsonRec.ResourcePath = "clients"
+            JsonRec.ResourcePath = "text_messages"
             JsonRec.GetRecord(ResourceId)
         Catch ex As Exception
             Throw New Exception(ex.Message)
