@@ -26,97 +26,97 @@ Public Class ThermalReceipts
             Dim PageWidth As Double = 190
             Dim LeftMargin As Integer = 27
 
-            Dim PrintFont As Font = New Font("Tahoma", 9, FontStyle.Bold)
-            Dim PrintFontSM As Font = New Font("Arial Black", 6, FontStyle.Italic)
-            Dim AsterisksFont As Font = New Font("Lucida Console", 8, FontStyle.Regular)
-            Dim ContentFont As Font = New Font("Tahoma", 8, FontStyle.Regular)
+            Using PrintFont As Font = New Font("Tahoma", 9, FontStyle.Bold),
+                    PrintFontSM As Font = New Font("Arial Black", 6, FontStyle.Italic),
+                    AsterisksFont As Font = New Font("Lucida Console", 8, FontStyle.Regular),
+                    ContentFont As Font = New Font("Tahoma", 8, FontStyle.Regular),
+                    TextFormatter As StringFormat = New StringFormat
+                TextFormatter.Alignment = StringAlignment.Center
+                TextFormatter.LineAlignment = StringAlignment.Center
+                ' Under Mono the printed text comes out larger than MeasureString sizes its box, so the
+                ' boxes must not clip it.
+                TextFormatter.FormatFlags = StringFormatFlags.NoClip
 
-            Dim TextFormatter As StringFormat = New StringFormat
-            TextFormatter.Alignment = StringAlignment.Center
-            TextFormatter.LineAlignment = StringAlignment.Center
-            ' Under Mono the printed text comes out larger than MeasureString sizes its box, so the
-            ' boxes must not clip it.
-            TextFormatter.FormatFlags = StringFormatFlags.NoClip
+                Dim vertical_offset = 0
+                Dim TextToDraw As String
 
-            Dim vertical_offset = 0
-            Dim TextToDraw As String
+                'Print out the header ...
+                TextToDraw = GlobalVariables.CompanyName
+                Dim Layout As RectangleF = New RectangleF
+                Layout.Width = PageWidth
+                ' Height is measured with the same wrap width as the layout, so wrapped lines fit the
+                ' rectangle.
+                Layout.Height = e.Graphics.MeasureString(TextToDraw, PrintFont, CInt(PageWidth)).Height
+                Dim Location As PointF = New PointF
+                Location.X = 0
+                Location.Y = 20
+                Layout.Location = Location
+                e.Graphics.DrawString(TextToDraw, PrintFont, Brushes.Black, Layout, TextFormatter)
+                vertical_offset = vertical_offset + e.Graphics.MeasureString(TextToDraw, PrintFont, CInt(PageWidth)).Height + 20
 
-            'Print out the header ...
-            TextToDraw = GlobalVariables.CompanyName
-            Dim Layout As RectangleF = New RectangleF
-            Layout.Width = PageWidth
-            ' Height is measured with the same wrap width as the layout, so wrapped lines fit the
-            ' rectangle.
-            Layout.Height = e.Graphics.MeasureString(TextToDraw, PrintFont, CInt(PageWidth)).Height
-            Dim Location As PointF = New PointF
-            Location.X = 0
-            Location.Y = 20
-            Layout.Location = Location
-            e.Graphics.DrawString(TextToDraw, PrintFont, Brushes.Black, Layout, TextFormatter)
-            vertical_offset = vertical_offset + e.Graphics.MeasureString(TextToDraw, PrintFont, CInt(PageWidth)).Height + 20
+                'Print out company name and address ...
+                TextToDraw = ""
+                TextToDraw = TextToDraw & GlobalVariables.CompanyAddressLine1
+                TextToDraw = TextToDraw & Environment.NewLine & GlobalVariables.CompanyAddressLine2
+                TextToDraw = TextToDraw & Environment.NewLine & GlobalVariables.CompanyCity & " - " & GlobalVariables.CompanyZip
+                TextToDraw = TextToDraw & Environment.NewLine & GlobalVariables.CompanyTelephone
+                TextToDraw = TextToDraw & Environment.NewLine & GlobalVariables.CompanyEmail
+                TextToDraw = TextToDraw & Environment.NewLine & Environment.NewLine & TransactionDate
+                TextToDraw = TextToDraw & Environment.NewLine & "TRANS # " & CStr(TransId)
+                Layout.Height = e.Graphics.MeasureString(TextToDraw, PrintFontSM, CInt(PageWidth)).Height
+                Location.Y = Location.Y + e.Graphics.MeasureString(GlobalVariables.CompanyName, PrintFont, CInt(PageWidth)).Height + 1
+                Layout.Location = Location
+                e.Graphics.DrawString(TextToDraw, PrintFontSM, Brushes.Black, Layout, TextFormatter)
+                vertical_offset = vertical_offset + e.Graphics.MeasureString(TextToDraw, PrintFontSM, CInt(PageWidth)).Height + 1
 
-            'Print out company name and address ...
-            TextToDraw = ""
-            TextToDraw = TextToDraw & GlobalVariables.CompanyAddressLine1
-            TextToDraw = TextToDraw & Environment.NewLine & GlobalVariables.CompanyAddressLine2
-            TextToDraw = TextToDraw & Environment.NewLine & GlobalVariables.CompanyCity & " - " & GlobalVariables.CompanyZip
-            TextToDraw = TextToDraw & Environment.NewLine & GlobalVariables.CompanyTelephone
-            TextToDraw = TextToDraw & Environment.NewLine & GlobalVariables.CompanyEmail
-            TextToDraw = TextToDraw & Environment.NewLine & Environment.NewLine & TransactionDate
-            TextToDraw = TextToDraw & Environment.NewLine & "TRANS # " & CStr(TransId)
-            Layout.Height = e.Graphics.MeasureString(TextToDraw, PrintFontSM, CInt(PageWidth)).Height
-            Location.Y = Location.Y + e.Graphics.MeasureString(GlobalVariables.CompanyName, PrintFont, CInt(PageWidth)).Height + 1
-            Layout.Location = Location
-            e.Graphics.DrawString(TextToDraw, PrintFontSM, Brushes.Black, Layout, TextFormatter)
-            vertical_offset = vertical_offset + e.Graphics.MeasureString(TextToDraw, PrintFontSM, CInt(PageWidth)).Height + 1
+                'PRINT OUT RECEIPT TYPE
+                Dim AddressText As String = TextToDraw
+                TextToDraw = ReceiptType
+                Layout.Height = e.Graphics.MeasureString(TextToDraw, PrintFont, CInt(PageWidth)).Height
+                Location.Y = Location.Y + e.Graphics.MeasureString(AddressText, PrintFontSM, CInt(PageWidth)).Height + 15
+                Layout.Location = Location
+                e.Graphics.DrawString(TextToDraw, PrintFont, Brushes.Black, Layout, TextFormatter)
+                vertical_offset = vertical_offset + e.Graphics.MeasureString(TextToDraw, PrintFont, CInt(PageWidth)).Height + 5
 
-            'PRINT OUT RECEIPT TYPE
-            Dim AddressText As String = TextToDraw
-            TextToDraw = ReceiptType
-            Layout.Height = e.Graphics.MeasureString(TextToDraw, PrintFont, CInt(PageWidth)).Height
-            Location.Y = Location.Y + e.Graphics.MeasureString(AddressText, PrintFontSM, CInt(PageWidth)).Height + 15
-            Layout.Location = Location
-            e.Graphics.DrawString(TextToDraw, PrintFont, Brushes.Black, Layout, TextFormatter)
-            vertical_offset = vertical_offset + e.Graphics.MeasureString(TextToDraw, PrintFont, CInt(PageWidth)).Height + 5
+                'PRINT OUT ASTERISKS
+                e.Graphics.DrawString(StrDup(LeftMargin, "_"), AsterisksFont, Brushes.Black, 0, vertical_offset)
 
-            'PRINT OUT ASTERISKS
-            e.Graphics.DrawString(StrDup(LeftMargin, "_"), AsterisksFont, Brushes.Black, 0, vertical_offset)
+                'PRINT OUT CONTENT
+                TextToDraw = ""
+                TextToDraw = TextToDraw & "ACCOUNT #   : " & AccountId
+                TextToDraw = TextToDraw & Environment.NewLine & Environment.NewLine & "CLIENT NAME : " & ClientName
 
-            'PRINT OUT CONTENT
-            TextToDraw = ""
-            TextToDraw = TextToDraw & "ACCOUNT #   : " & AccountId
-            TextToDraw = TextToDraw & Environment.NewLine & Environment.NewLine & "CLIENT NAME : " & ClientName
+                ' Zero means no transfer: the receipt shows payment method and reference; otherwise it
+                ' shows the target account.
+                If TransferAccountId = 0 Then
+                    TextToDraw = TextToDraw & Environment.NewLine & Environment.NewLine & "PAYMENT METHOD : " & PaymentMethod
+                    TextToDraw = TextToDraw & Environment.NewLine & Environment.NewLine & "PAYMENT REF. NO  : " & PaymentRefNo
+                Else
+                    TextToDraw = TextToDraw & Environment.NewLine & Environment.NewLine & "TRANSFERRED TO : " & TransferAccountId
+                End If
 
-            ' Zero means no transfer: the receipt shows payment method and reference; otherwise it
-            ' shows the target account.
-            If TransferAccountId = 0 Then
-                TextToDraw = TextToDraw & Environment.NewLine & Environment.NewLine & "PAYMENT METHOD : " & PaymentMethod
-                TextToDraw = TextToDraw & Environment.NewLine & Environment.NewLine & "PAYMENT REF. NO  : " & PaymentRefNo
-            Else
-                TextToDraw = TextToDraw & Environment.NewLine & Environment.NewLine & "TRANSFERRED TO : " & TransferAccountId
-            End If
+                ' For example, 1234.5 prints as "1,234.50".
+                TextToDraw = TextToDraw & Environment.NewLine & Environment.NewLine & "AMOUNT : " & Format(TransactionAmount, "#,##0.00")
 
-            ' For example, 1234.5 prints as "1,234.50".
-            TextToDraw = TextToDraw & Environment.NewLine & Environment.NewLine & "AMOUNT : " & Format(TransactionAmount, "#,##0.00")
+                Layout.Height = e.Graphics.MeasureString(TextToDraw, ContentFont, CInt(PageWidth)).Height
+                Location.Y = Location.Y + e.Graphics.MeasureString(ReceiptType, PrintFont, CInt(PageWidth)).Height + 15
+                Layout.Location = Location
+                ' Switched only after the centred header blocks are drawn; moving it earlier would
+                ' left-align them too.
+                TextFormatter.Alignment = StringAlignment.Near
+                TextFormatter.LineAlignment = StringAlignment.Near
+                e.Graphics.DrawString(TextToDraw, ContentFont, Brushes.Black, Layout, TextFormatter)
+                vertical_offset = vertical_offset + e.Graphics.MeasureString(TextToDraw, ContentFont, CInt(PageWidth)).Height + 30
 
-            Layout.Height = e.Graphics.MeasureString(TextToDraw, ContentFont, CInt(PageWidth)).Height
-            Location.Y = Location.Y + e.Graphics.MeasureString(ReceiptType, PrintFont, CInt(PageWidth)).Height + 15
-            Layout.Location = Location
-            ' Switched only after the centred header blocks are drawn; moving it earlier would
-            ' left-align them too.
-            TextFormatter.Alignment = StringAlignment.Near
-            TextFormatter.LineAlignment = StringAlignment.Near
-            e.Graphics.DrawString(TextToDraw, ContentFont, Brushes.Black, Layout, TextFormatter)
-            vertical_offset = vertical_offset + e.Graphics.MeasureString(TextToDraw, ContentFont, CInt(PageWidth)).Height + 30
+                'PRINT OUT ASTERISKS
+                TextToDraw = StrDup(LeftMargin, "=")
+                e.Graphics.DrawString(TextToDraw, AsterisksFont, Brushes.Black, 0, vertical_offset)
 
-            'PRINT OUT ASTERISKS
-            TextToDraw = StrDup(LeftMargin, "=")
-            e.Graphics.DrawString(TextToDraw, AsterisksFont, Brushes.Black, 0, vertical_offset)
-
-            'ADVANCE DOWN SO WE CAN CUT PAPER
-            vertical_offset = vertical_offset + 250
-            TextToDraw = "^"
-            e.Graphics.DrawString(TextToDraw, AsterisksFont, Brushes.Black, 0, vertical_offset)
+                'ADVANCE DOWN SO WE CAN CUT PAPER
+                vertical_offset = vertical_offset + 250
+                TextToDraw = "^"
+                e.Graphics.DrawString(TextToDraw, AsterisksFont, Brushes.Black, 0, vertical_offset)
+            End Using
 
         Catch ex As Exception
             ' Errors are shown, not thrown, so one failed page does not stop the remaining copies.
