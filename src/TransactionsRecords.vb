@@ -89,9 +89,9 @@ Public Class Expenses
                 ' This runs for every record, even one that added no row, and recolours the
                 ' current last row.
                 If grdv.Rows.Count > 0 Then
-                    ' Only while the grid holds exactly one row is that row Gainsboro; every later
-                    ' row is White.
-                    If grdv.Rows.Count - 1 = 0 Then
+                    ' Rows at even positions are Gainsboro and rows at odd positions are White,
+                    ' alternating like the list view.
+                    If (grdv.Rows.Count - 1) Mod 2 = 0 Then
                         grdv.Rows(grdv.Rows.Count - 1).DefaultCellStyle.BackColor = Color.Gainsboro
                     Else
                         grdv.Rows(grdv.Rows.Count - 1).DefaultCellStyle.BackColor = Color.White
