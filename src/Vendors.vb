@@ -53,7 +53,6 @@ Public Class Vendors
         Try
             Dim objReq As New JSONRequest With {.ResourcePath = "vendors"}
             objReq.GetRecords("")
-            GlobalVariables.StatusTypesCache = objReq.JsonArray
             Dim arrList As Array = objReq.JsonArray
             Dim items As New Dictionary(Of String, Integer)()
 
