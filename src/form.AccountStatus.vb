@@ -20,7 +20,7 @@ Public Class frmaccountstatus
             MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
-    Private Sub txtdate_ValueChanged(sender As Object, e As EventArgs) Handles txtdate.ValueChanged
+    Private Sub txtdate_ValueChanged(sender As Object, e As EventArgs) Handles txtdate.ValueChanged, txtdate.CloseUp
         txtdate.CustomFormat = "dd/MMM/yyyy"
     End Sub
 
