@@ -105,7 +105,7 @@ Public Class frmcreatecharge
             ElseIf (txtamountorrate.Text = "" Or IsNumeric(txtamountorrate.Text) = False) Then
                 MsgBox("Please enter the correct Amount/Rate.", vbCritical + vbOKOnly, "Validation")
                 txtamountorrate.Focus()
-            ElseIf (txtgraceperiod.Text = "") Then
+            ElseIf (txtgraceperiod.Text = "" Or IsNumeric(txtgraceperiod.Text) = False) Then
                 MsgBox("Please enter a grace period for the charge.", vbCritical + vbOKOnly, "Validation")
                 txtgraceperiod.Focus()
             ElseIf ((cboratebasis.Text = "" Or cboratebasis.Text = "--NOT SELECTED--") And cbocalculationmethod.Text = "PERCENTAGE") Then
@@ -120,6 +120,9 @@ Public Class frmcreatecharge
             ElseIf (cboglaccount.SelectedValue.ToString = "0") Then
                 MsgBox("You can not use a header account.", vbCritical + vbOKOnly, "Validation.")
                 cboglaccount.Focus()
+            ElseIf (cbocurrencies.Text = "" Or cbocurrencies.Text = "SELECT CURRENCY" Or cbocurrencies.SelectedValue Is Nothing) Then
+                MsgBox("Please select a currency.", vbCritical + vbOKOnly, "Validation.")
+                cbocurrencies.Focus()
             Else
                 'Create a new class to hold the charge details
                 Dim objChargeData As New MyChargeData
@@ -271,6 +274,7 @@ Public Class frmcreatecharge
                 End If
                 If (cboappliesto.Text = "LOANS" And cbochargetype.Text = "FEE") Then
                     cbotimeofcharge.Items.Clear()
+                    cbotimeofcharge.Items.Add("--NOT SELECTED--")
                     cbotimeofcharge.Items.Add("MANUAL")
                     cbotimeofcharge.Items.Add("FIRST INSTALLMENT")
                     cbotimeofcharge.Items.Add("DISBURSEMENT")
@@ -334,7 +338,7 @@ Public Class frmcreatecharge
                 cbocalculationmethod.Items.Add("FIXED AMOUNT")
             End If
             If (cboappliesto.Text = "SAVINGS" And (cbotimeofcharge.Text = "WITHDRAWAL" Or cbotimeofcharge.Text = "TRANSFER")) Then
-                cbocalculationmethod.Items.Add("FIXED AMOUNT")
+                If Not cbocalculationmethod.Items.Contains("FIXED AMOUNT") Then cbocalculationmethod.Items.Add("FIXED AMOUNT")
                 cbocalculationmethod.Items.Add("PERCENTAGE")
             End If
 
