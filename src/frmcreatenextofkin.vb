@@ -99,6 +99,13 @@ Public Class frmcreatenextofkin
                 Exit Sub
             End If
 
+            ' "SELECT RELATIONSHIP" must match the placeholder passed to PopulateCombobox in Load.
+            If cborelationships.Text = "" Or cborelationships.Text = "SELECT RELATIONSHIP" Then
+                MsgBox("Please select a relationship", MsgBoxStyle.Critical, "Validation")
+                cborelationships.Focus()
+                Exit Sub
+            End If
+
             Dim instance_of_new_client As New ClientData
             With instance_of_new_client
                 .client_id = Me.ClientId
