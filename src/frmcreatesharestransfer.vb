@@ -143,7 +143,7 @@ Public Class frmcreatesharestransfer
 
 
             If IsNumeric(txtnoofshares.Text) = True Then
-                Qty = txtnoofshares.Text
+                Qty = Math.Round(CDbl(txtnoofshares.Text))
             End If
             If IsNumeric(txtpricepershare.Text) = True Then
                 Price = txtpricepershare.Text
