@@ -68,9 +68,9 @@ Public Class frmcreatestandinginstructions
 
     End Sub
 
-    Private Sub txtdate_ValueChanged(sender As Object, e As EventArgs) Handles txtdate.ValueChanged
-        ' The first real change replaces the blank format, which is how the save check knows a
-        ' date was chosen.
+    Private Sub txtdate_ValueChanged(sender As Object, e As EventArgs) Handles txtdate.ValueChanged, txtdate.CloseUp
+        ' The first real change, or closing the calendar, replaces the blank format, which is how
+        ' the save check knows a date was chosen.
         txtdate.CustomFormat = "dd/MMM/yyyy"
     End Sub
 
@@ -189,11 +189,11 @@ Public Class frmcreatestandinginstructions
         Me.Dispose()
     End Sub
 
-    Private Sub txtstartdate_ValueChanged(sender As Object, e As EventArgs) Handles txtstartdate.ValueChanged
+    Private Sub txtstartdate_ValueChanged(sender As Object, e As EventArgs) Handles txtstartdate.ValueChanged, txtstartdate.CloseUp
         txtstartdate.CustomFormat = "dd/MMM/yyyy"
     End Sub
 
-    Private Sub txtenddate_ValueChanged(sender As Object, e As EventArgs) Handles txtenddate.ValueChanged
+    Private Sub txtenddate_ValueChanged(sender As Object, e As EventArgs) Handles txtenddate.ValueChanged, txtenddate.CloseUp
         txtenddate.CustomFormat = "dd/MMM/yyyy"
     End Sub
 
