@@ -6,9 +6,9 @@ Public Class frmgroupmembership
     End Sub
     Private Sub btnsave_Click(sender As Object, e As EventArgs) Handles btnsave.Click
         Try
-            ' IsNumeric accepts decimals, so "12.7" passes and is rounded to 13 in the Integer
+            ' IsNumeric accepts decimals, so a whole number is also required for the Integer
             ' client_id.
-            If txtclientid.Text = "" Or IsNumeric(txtclientid.Text) = False Then
+            If txtclientid.Text = "" OrElse IsNumeric(txtclientid.Text) = False OrElse CDbl(txtclientid.Text) <> Math.Floor(CDbl(txtclientid.Text)) Then
                 MsgBox("Please enter the correct client.", vbOKOnly + vbCritical, "Validation")
                 txtclientid.Focus()
                 Exit Sub
