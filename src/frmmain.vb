@@ -12,7 +12,7 @@ Public Class frmmain
     Private Sub frmmain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Fills the primary screen's working area instead of using the Maximized state, so
         ' btnrestore can switch between the two sizes.
-        Location = New Point(0, 0)
+        Location = Screen.PrimaryScreen.WorkingArea.Location
 
         Height = Screen.PrimaryScreen.WorkingArea.Height
         Width = Screen.PrimaryScreen.WorkingArea.Width
@@ -172,7 +172,7 @@ Public Class frmmain
             Dim w As Integer = (Screen.PrimaryScreen.WorkingArea.Width - Width) / 2
             Location = New Point(w, h)
         Else
-            Location = New Point(0, 0)
+            Location = Screen.PrimaryScreen.WorkingArea.Location
 
             Height = Screen.PrimaryScreen.WorkingArea.Height
             Width = Screen.PrimaryScreen.WorkingArea.Width
