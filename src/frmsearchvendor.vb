@@ -16,7 +16,7 @@ Public Class frmsearchvendor
     End Sub
 
     Sub GetRecords()
-        Dim filter As String = "&search=" + txtsearch.Text
+        Dim filter As String = "&search=" + urlencode(txtsearch.Text)
 
         Dim vendors As New Vendors
         vendors.PopulateLstBox(lstrecords, filter)
