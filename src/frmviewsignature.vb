@@ -40,7 +40,9 @@ Public Class frmviewsignature
                 If objfileinfo.Length > 50000 Then
                     MsgBox("The signature size must be 50 kbs or less. The photo you are attaching has " & (objfileinfo.Length / 1000) & " kbs. Please resize the photo.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Validation")
                 Else
-                    Me.picclient.Image = Image.FromFile(strfoldername)
+                    Using imgFromFile As Image = Image.FromFile(strfoldername)
+                        Me.picclient.Image = New Bitmap(imgFromFile)
+                    End Using
                     Dim sb As StringBuilder = New StringBuilder("")
                     Dim byt As Byte() = System.IO.File.ReadAllBytes(strfoldername)
                     Dim s As String = ""
