@@ -6,7 +6,9 @@ Module mdlimages
     Public Function byteArrayToImage(ByVal byteArrayIn As Byte()) As Image
         Try
             Using MS As New MemoryStream(byteArrayIn)
-                Return Image.FromStream(MS)
+                Using img As Image = Image.FromStream(MS)
+                    Return New Bitmap(img)
+                End Using
             End Using
         Catch ex As Exception
             Return Nothing
