@@ -134,20 +134,25 @@ Public Class usrctrlaccounts
     End Sub
 
     Private Sub lblshares_Click(sender As Object, e As EventArgs) Handles lblshares.Click
-        'select account type Shares
-        'get the records
-        BlnReady = False
+        Try
+            'select account type Shares
+            'get the records
+            BlnReady = False
+            usrctrlpagination.Page = 1
 
-        cbooffices.Text = "ALL OFFICES"
+            cbooffices.Text = "ALL OFFICES"
 
-        Dim sharesproducts As New SharesProducts
-        sharesproducts.PopulateCombobox(cboproducts, "ALL PRODUCTS")
+            Dim sharesproducts As New SharesProducts
+            sharesproducts.PopulateCombobox(cboproducts, "ALL PRODUCTS")
 
-        Dim accountstatuses As New StatusTypes
-        accountstatuses.PopulateStatusCombobox(cboaccountstatus, "ALL STATUSES", "SHARES")
+            Dim accountstatuses As New StatusTypes
+            accountstatuses.PopulateStatusCombobox(cboaccountstatus, "ALL STATUSES", "SHARES")
 
-        ResourceType = "SHARES"
-        GetRecords()
+            ResourceType = "SHARES"
+            GetRecords()
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Error")
+        End Try
     End Sub
 
     Private Sub lblsavingsaccounts_Click(sender As Object, e As EventArgs) Handles lblsavingsaccounts.Click
@@ -155,6 +160,7 @@ Public Class usrctrlaccounts
             'select account type Savings
             'get the records
             BlnReady = False
+            usrctrlpagination.Page = 1
 
             cbooffices.Text = "ALL OFFICES"
 
@@ -176,6 +182,7 @@ Public Class usrctrlaccounts
             'select account type Loans
             'get the records
             BlnReady = False
+            usrctrlpagination.Page = 1
 
             cbooffices.Text = "ALL OFFICES"
 
