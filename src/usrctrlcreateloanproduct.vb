@@ -216,6 +216,7 @@ Public Class usrctrlcreateloanproduct
     Public Sub ClearFields()
         txtproductname.Text = ""
         txtdescription.Text = ""
+        txtgraceperiod.Text = ""
         cbocurrencies.Text = "SELECT CURRENCY"
         cborepaymentfrequency.Text = "SELECT FREQUENCY"
         cbointeresttype.Text = "SELECT INTEREST TYPE"
