@@ -457,7 +457,7 @@ Public Class CreateExpenseControl
         End With
     End Sub
 
-    Private Sub txtdate_ValueChanged(sender As Object, e As EventArgs) Handles txtdate.ValueChanged
+    Private Sub txtdate_ValueChanged(sender As Object, e As EventArgs) Handles txtdate.ValueChanged, txtdate.CloseUp
         ' Any change of value, including one made from code, switches the picker out of the blank
         ' " " format. Save treats that switch as the user having chosen a date.
         txtdate.CustomFormat = "dd/MMM/yyyy"
@@ -490,7 +490,7 @@ Public Class CreateExpenseControl
         End Try
     End Sub
 
-    Private Sub txtduedate_ValueChanged(sender As Object, e As EventArgs) Handles txtduedate.ValueChanged
+    Private Sub txtduedate_ValueChanged(sender As Object, e As EventArgs) Handles txtduedate.ValueChanged, txtduedate.CloseUp
         Try
             txtduedate.CustomFormat = "dd/MMM/yyyy"
         Catch ex As Exception

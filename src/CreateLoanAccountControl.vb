@@ -436,14 +436,14 @@ Public Class CreateLoanAccountControl
         CalculateSchedule()
     End Sub
 
-    Private Sub txtfirstpaymentdate_ValueChanged(sender As Object, e As EventArgs) Handles txtfirstpaymentdate.ValueChanged
+    Private Sub txtfirstpaymentdate_ValueChanged(sender As Object, e As EventArgs) Handles txtfirstpaymentdate.ValueChanged, txtfirstpaymentdate.CloseUp
         ' Any pick replaces the blank format, which is what marks the first repayment date as
         ' chosen.
         txtfirstpaymentdate.CustomFormat = "dd/MMM/yyyy"
         CalculateSchedule()
     End Sub
 
-    Private Sub txtdate_ValueChanged(sender As Object, e As EventArgs) Handles txtdate.ValueChanged
+    Private Sub txtdate_ValueChanged(sender As Object, e As EventArgs) Handles txtdate.ValueChanged, txtdate.CloseUp
         ' Any pick replaces the blank format, which is what marks the creation date as chosen for
         ' saving.
         txtdate.CustomFormat = "dd/MMM/yyyy"

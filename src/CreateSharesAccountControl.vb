@@ -147,7 +147,7 @@ Public Class CreateSharesAccountControl
         End With
     End Sub
 
-    Private Sub txtdate_ValueChanged(sender As Object, e As EventArgs) Handles txtdate.ValueChanged
+    Private Sub txtdate_ValueChanged(sender As Object, e As EventArgs) Handles txtdate.ValueChanged, txtdate.CloseUp
         ' Any pick replaces the blank format, which clears the "no date" state.
         txtdate.CustomFormat = "dd/MMM/yyyy"
     End Sub

@@ -327,7 +327,7 @@ Public Class PayBillsControl
         LoadBills()
     End Sub
 
-    Private Sub txtdate_ValueChanged(sender As Object, e As EventArgs) Handles txtdate.ValueChanged
+    Private Sub txtdate_ValueChanged(sender As Object, e As EventArgs) Handles txtdate.ValueChanged, txtdate.CloseUp
         txtdate.CustomFormat = "dd/MMM/yyyy"
     End Sub
 

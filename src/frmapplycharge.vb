@@ -53,7 +53,7 @@ Public Class frmapplycharge
 
     End Sub
 
-    Private Sub txtdate_ValueChanged(sender As Object, e As EventArgs) Handles txtdate.ValueChanged
+    Private Sub txtdate_ValueChanged(sender As Object, e As EventArgs) Handles txtdate.ValueChanged, txtdate.CloseUp
         ' Any date change replaces the blank marker, so the save check passes once the user has
         ' picked a date.
         txtdate.CustomFormat = "dd/MMM/yyyy"

@@ -47,7 +47,7 @@ Public Class frmcreatesharestransactions
         End Try
     End Sub
 
-    Private Sub txtdate_ValueChanged(sender As Object, e As EventArgs) Handles txtdate.ValueChanged
+    Private Sub txtdate_ValueChanged(sender As Object, e As EventArgs) Handles txtdate.ValueChanged, txtdate.CloseUp
         txtdate.CustomFormat = "dd/MMM/yyyy"
     End Sub
 

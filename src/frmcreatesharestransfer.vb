@@ -19,7 +19,7 @@ Public Class frmcreatesharestransfer
         txtnoofshares.Text = ""
     End Sub
 
-    Private Sub txtdate_ValueChanged(sender As Object, e As EventArgs) Handles txtdate.ValueChanged
+    Private Sub txtdate_ValueChanged(sender As Object, e As EventArgs) Handles txtdate.ValueChanged, txtdate.CloseUp
         txtdate.CustomFormat = "dd/MMM/yyyy"
     End Sub
 
