@@ -63,7 +63,7 @@ Public Class MpesaTransactions
 
         Try
             Dim http As New JSONRequest
-            http.ResourcePath = "clients"
+            http.ResourcePath = "mpesa_transactions"
             http.GetRecord(ResourceId)
         Catch ex As Exception
             Throw New Exception(ex.Message)
