@@ -193,7 +193,7 @@ Public Class frmcreatesharestransactions
             Dim total As Double
             If IsNumeric(txtnoofshares.Text) = True Then
                 ' Non-numeric text leaves the value at 0.
-                noOfShares = txtnoofshares.Text
+                noOfShares = Math.Round(CDbl(txtnoofshares.Text))
             End If
             If IsNumeric(txtpricepershare.Text) = True Then
                 pricePerShare = txtpricepershare.Text
