@@ -97,7 +97,7 @@ Public Class frmcreatestandinginstructions
             If txtdate.CustomFormat = " " Then
                 MsgBox("Please select a date.", MsgBoxStyle.Critical, "Validation")
                 txtdate.Focus()
-            ElseIf txtcreditaccountid.Text = "" Or IsNumeric(txtcreditaccountid.Text) = False Then
+            ElseIf txtcreditaccountid.Text = "" OrElse IsNumeric(txtcreditaccountid.Text) = False OrElse CDbl(txtcreditaccountid.Text) <> Math.Floor(CDbl(txtcreditaccountid.Text)) Then
                 MsgBox("Please enter the correct credit account id.", MsgBoxStyle.Critical, "Validation")
                 txtcreditaccountid.Focus()
             ElseIf cbocreditaccounttype.Text = "" Or cbocreditaccounttype.Text = "SELECT ACCOUNT TYPE" Then
