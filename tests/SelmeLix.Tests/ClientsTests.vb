@@ -522,7 +522,7 @@ Public Class ClientsTests
         Assert.Empty(Ui.Read(Function() Rows(Account.lstrecords)))
     End Sub
 
-    ''' <summary>Issue 15 item 5: the pager reloads the members list.</summary>
+    ''' <summary>The pager reloads the members list.</summary>
     <Fact>
     Public Sub PagingMembersReloadsThem()
         Dim business = NewClient(Unique("GROUP"), True)

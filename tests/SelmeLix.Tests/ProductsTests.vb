@@ -340,7 +340,7 @@ Public Class ProductsTests
         Assert.Single(SearchCharges("SHARE PURCHASE FEE"))
     End Sub
 
-    ''' <summary>Issue 15 item 4: a filter chosen on page 2 shows page 1 of the filtered list.</summary>
+    ''' <summary>A filter chosen on page 2 shows page 1 of the filtered list.</summary>
     <Fact>
     Public Sub FilterOnPage2ShowsPage1()
         OpenCharges()
