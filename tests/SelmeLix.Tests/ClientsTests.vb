@@ -499,6 +499,10 @@ Public Class ClientsTests
         Ui.Run(Sub() Account.AddClientToolStripMenuItem.PerformClick())
         Ui.Run(Sub()
                    With Ui.App.frmgroupmembership
+                       ' A fractional id is refused, not rounded to the next client's id.
+                       .txtclientid.Text = member & ".6"
+                       .btnsave.PerformClick()
+                       Assert.Equal("Validation: Please enter the correct client.", Ui.LastMessage())
                        .txtclientid.Text = CStr(member)
                        Invoke(Ui.App.frmgroupmembership, "txtclientid_LostFocus", EventArgs.Empty)
                        Assert.Equal("JANE  " & last, .txtclientname.Text)

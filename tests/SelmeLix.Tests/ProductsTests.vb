@@ -283,6 +283,39 @@ Public Class ProductsTests
         Assert.Equal({name, "FEE", "SAVINGS", "ONE TIME", "KES 250.00"}, SearchCharges(name).Single())
     End Sub
 
+    ''' <summary>A savings withdrawal fee offers each calculation method once, and a charge with no
+    ''' currency chosen is refused.</summary>
+    <Fact>
+    Public Sub CreateChargeNeedsACurrency()
+        OpenCharges()
+        Dim closed = False
+        Ui.Post(Sub()
+                    Ui.App.frmmain.usrctrlcharges.btnadd.PerformClick()
+                    closed = True
+                End Sub)
+        Ui.WaitUntil(Function() Ui.App.frmcreatecharge.Visible)
+        Ui.Run(Sub()
+                   With Ui.App.frmcreatecharge
+                       .cboappliesto.Text = "SAVINGS"
+                       .cbochargetype.Text = "FEE"
+                       .txtchargename.Text = Unique("FEE")
+                       .cbofrequency.Text = "ONE TIME"
+                       .cbotimeofcharge.Text = "WITHDRAWAL"
+                       Assert.Equal({"--NOT SELECTED--", "FIXED AMOUNT", "PERCENTAGE"}, .cbocalculationmethod.Items.Cast(Of String)())
+                       .txtmincharge.Text = "0"
+                       .txtmaxcharge.Text = "0"
+                       .cbocalculationmethod.Text = "FIXED AMOUNT"
+                       .txtamountorrate.Text = "250"
+                       .cboactive.Text = "ACTIVE"
+                       .cboglaccount.SelectedValue = 12
+                       .btnsave.PerformClick()
+                       Assert.Equal("Validation.: Please select a currency.", Ui.LastMessage())
+                       .btncancel.PerformClick()
+                   End With
+               End Sub)
+        Ui.WaitUntil(Function() closed)
+    End Sub
+
     <Fact>
     Public Sub EditCharge()
         OpenCharges()
@@ -421,6 +454,8 @@ Public Class ProductsTests
         Assert.Matches("Success: The product # \d+ was created succesfully", NewProduct("LOANS", name))
         Dim row = SearchProducts(name).Single()
         Assert.Equal({name, "SCHOOL FEES LOAN", "KES 100,000.00"}, row.Take(3))
+        ' The editor is reset for the next product, grace period too.
+        Assert.Equal("", Ui.Read(Function() Ui.App.frmmain.usrctrlcreateloanproduct.txtgraceperiod.Text))
         EditFirstProduct()
         Assert.Equal({"LOAN PROCESSING FEE"}, Ui.Read(Function() Ticked(Ui.App.frmmain.usrctrlcreateloanproduct.lstrecords)))
         ' Saved unchanged: the loan editor's ADD keeps the mode it was left in.

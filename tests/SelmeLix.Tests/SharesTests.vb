@@ -230,7 +230,9 @@ Public Class SharesTests
                            Invoke(Ui.App.frmcreatesharestransfer, "txttransferaccountid_LostFocus", EventArgs.Empty)
                            shown.Add(.txtclientname.Text)
                        Next
-                       .txtnoofshares.Text = 6
+                       ' 5.6 shares are posted as 6, and the amount is that of 6.
+                       .txtnoofshares.Text = "5.6"
+                       Assert.Equal(Format(6 * CDbl(.txtpricepershare.Text), "#,##0.00"), .txtamount.Text)
                        .btnsave.PerformClick()
                    End With
                End Sub)
