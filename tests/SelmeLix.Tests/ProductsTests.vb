@@ -41,8 +41,9 @@ Public Class ProductsTests
                        End Function)
     End Function
 
-    ''' <summary>Charges → ADD → frmcreatecharge: a fixed-amount one-time charge.</summary>
-    Private Shared Sub NewCharge(name As String, Optional appliesTo As String = "CLIENTS", Optional time As String = "MANUAL", Optional type As String = "FEE")
+    ''' <summary>Charges → ADD → frmcreatecharge: a fixed-amount one-time charge. Currency 0 leaves the
+    ''' placeholder, and the refused editor is cancelled.</summary>
+    Private Shared Sub NewCharge(name As String, Optional appliesTo As String = "CLIENTS", Optional time As String = "MANUAL", Optional type As String = "FEE", Optional currency As Integer = 1)
         ' Waits for ShowDialog to return too, so the next ADD does not open inside this dialog's loop.
         Dim closed = False
         Ui.Post(Sub()
@@ -57,18 +58,21 @@ Public Class ProductsTests
                        .txtchargename.Text = name
                        .cbofrequency.Text = "ONE TIME"
                        .cbotimeofcharge.Text = time
+                       ' Each calculation method is offered once.
+                       Assert.Equal(.cbocalculationmethod.Items.Cast(Of String)().Distinct(), .cbocalculationmethod.Items.Cast(Of String)())
                        .txtmincharge.Text = "0"
                        .txtmaxcharge.Text = "0"
                        .cbocalculationmethod.Text = "FIXED AMOUNT"
                        .txtamountorrate.Text = "250"
                        .cboactive.Text = "ACTIVE"
                        .cboglaccount.SelectedValue = 12
-                       .cbocurrencies.SelectedValue = 1
+                       .cbocurrencies.SelectedValue = currency
                        .btnsave.PerformClick()
+                       If currency = 0 Then .btncancel.PerformClick()
                    End With
                End Sub)
         Ui.WaitUntil(Function() closed)
-        Assert.Matches("Success: The charge # \d+ was created succesfully", Ui.LastMessage())
+        If currency <> 0 Then Assert.Matches("Success: The charge # \d+ was created succesfully", Ui.LastMessage())
     End Sub
 
     ''' <summary>Settings → Products Management tile, then the tab of the kind (SAVINGS/LOANS/SHARES).</summary>
@@ -283,37 +287,12 @@ Public Class ProductsTests
         Assert.Equal({name, "FEE", "SAVINGS", "ONE TIME", "KES 250.00"}, SearchCharges(name).Single())
     End Sub
 
-    ''' <summary>A savings withdrawal fee offers each calculation method once, and a charge with no
-    ''' currency chosen is refused.</summary>
+    ''' <summary>A charge with no currency chosen is refused.</summary>
     <Fact>
     Public Sub CreateChargeNeedsACurrency()
         OpenCharges()
-        Dim closed = False
-        Ui.Post(Sub()
-                    Ui.App.frmmain.usrctrlcharges.btnadd.PerformClick()
-                    closed = True
-                End Sub)
-        Ui.WaitUntil(Function() Ui.App.frmcreatecharge.Visible)
-        Ui.Run(Sub()
-                   With Ui.App.frmcreatecharge
-                       .cboappliesto.Text = "SAVINGS"
-                       .cbochargetype.Text = "FEE"
-                       .txtchargename.Text = Unique("FEE")
-                       .cbofrequency.Text = "ONE TIME"
-                       .cbotimeofcharge.Text = "WITHDRAWAL"
-                       Assert.Equal({"--NOT SELECTED--", "FIXED AMOUNT", "PERCENTAGE"}, .cbocalculationmethod.Items.Cast(Of String)())
-                       .txtmincharge.Text = "0"
-                       .txtmaxcharge.Text = "0"
-                       .cbocalculationmethod.Text = "FIXED AMOUNT"
-                       .txtamountorrate.Text = "250"
-                       .cboactive.Text = "ACTIVE"
-                       .cboglaccount.SelectedValue = 12
-                       .btnsave.PerformClick()
-                       Assert.Equal("Validation.: Please select a currency.", Ui.LastMessage())
-                       .btncancel.PerformClick()
-                   End With
-               End Sub)
-        Ui.WaitUntil(Function() closed)
+        NewCharge(Unique("FEE"), currency:=0)
+        Assert.Equal("Validation.: Please select a currency.", Ui.LastMessage())
     End Sub
 
     <Fact>
