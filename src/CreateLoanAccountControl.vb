@@ -184,8 +184,10 @@ Public Class CreateLoanAccountControl
                 Else
                     ' Equal-payment formula P * (r + r / ((1 + r)^n - 1)). For 1000 at r = 0.01
                     ' over 2 repayments the payment is 507.51: the first row is 497.51 principal
-                    ' plus 10.00 interest, the second 502.49 plus 5.02.
-                    vEMIPerInstallment = Math.Round(vPrincipal * (vPeriodInterestRate + (vPeriodInterestRate) / ((vPeriodInterestRate + 1) ^ vRepayments - 1)), 2)
+                    ' plus 10.00 interest, the second 502.49 plus 5.02. At r = 0 the payment is the
+                    ' principal split evenly.
+                    If vPeriodInterestRate = 0 Then vEMIPerInstallment = Math.Round(vPrincipal / vRepayments, 2) _
+                    Else vEMIPerInstallment = Math.Round(vPrincipal * (vPeriodInterestRate + (vPeriodInterestRate) / ((vPeriodInterestRate + 1) ^ vRepayments - 1)), 2)
                     vInterestPerInstallment = Math.Round(OutstandingPrincipal * vPeriodInterestRate, 2)
                     vPrincipalPerInstallment = Math.Round(vEMIPerInstallment - vInterestPerInstallment, 2)
                 End If

@@ -128,6 +128,12 @@ Public Class LoansTests
         NewLoan(client.Item1, "12000", "3", save:=False)
         Dim charges = Ui.Read(Function() Texts(Ui.App.frmmain.usrctrlcreateloanaccount.lstcharges))
         Assert.Equal({"FEE|LOAN PROCESSING FEE|ONE TIME|DISBURSEMENT|2.00% OF LOAN AMOUNT"}, charges)
+        ' With the rate cleared, the reducing-balance rows split the principal evenly.
+        Dim even = Ui.Read(Function()
+                               Ui.App.frmmain.usrctrlcreateloanaccount.txtannualinterestrate.Text = ""
+                               Return Texts(Ui.App.frmmain.usrctrlcreateloanaccount.lstschedule)
+                           End Function)
+        Assert.Equal("3|" & CStr(Date.Today.AddMonths(3)) & "|4,000.00|0.00|4,000.00", even(2))
         Dim loan = NewLoan(client.Item1, "12000", "3")
         Assert.Equal(3, loan.Item1.Count)
         Assert.Equal("1|" & CStr(Date.Today.AddMonths(1)) & "|3,960.27|120.00|4,080.27", loan.Item1(0))
