@@ -79,7 +79,7 @@ Public Class LoansAccountsSchedules
     Public Sub EditRecord(ResourceId As Double)
         Try
             Dim objjson As JSONRequest = New JSONRequest
-            objjson.ResourcePath = "savings_accounts_charges"
+            objjson.ResourcePath = "loans_accounts_charges"
             objjson.GetRecord(ResourceId)
             With frmcreatecharge
                 .Show()
