@@ -146,11 +146,16 @@ Public Class frmapplycharge
                     charge.client_charge_id = ResourceId
                     charge.transaction_date = Format(txtdate.Value, "yyyy-MM-dd")
                 End If
-            Else
+            ElseIf btnsave.Text = "&SAVE" Then
                 charge = New AccountChargesData
                 charge.account_id = ResourceId
                 charge.transaction_date = Format(txtdate.Value, "yyyy-MM-dd")
                 charge.charge_id = cbocharges.SelectedValue.ToString
+            Else
+                ' On update, ResourceId is taken as the account charge id.
+                charge = New AccountChargesUpdateData
+                charge.account_charge_id = ResourceId
+                charge.transaction_date = Format(txtdate.Value, "yyyy-MM-dd")
             End If
 
             charge.amount_or_rate = txtamountorrate.Text

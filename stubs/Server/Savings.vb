@@ -42,7 +42,7 @@ Module Savings
             .Join("charge_id", "charges", "charge_name"))
         Api.Route("savings_accounts_transactions", AddressOf TransactionsRoute)
 
-        ' PUT sends account_id = the account_charge_id and the combo's charge_id: both are ignored.
+        ' A PUT moves no charge to another account or charge: account_id and charge_id are kept.
         AccountCharges = Api.Crud(New ResourceDef With {.Name = "savings_accounts_charges", .IdField = "account_charge_id", .Label = "account charge",
             .NoUpdate = {"account_id", "charge_id"}, .DefaultSort = "transaction_date, account_charge_id",
             .BeforeSave = AddressOf CheckAccountCharge,
